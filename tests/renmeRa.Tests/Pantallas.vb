@@ -1,0 +1,43 @@
+Imports System.Reflection
+
+''' <summary>
+''' What the screen tests share: the SQL Server stand-in, started once on a free port with the
+''' program pointed at it, and the answers to the message boxes that a click shows.
+''' </summary>
+Public Module Pantallas
+
+    Private _servidor As SqlServerStandIn.Servidor
+
+    Public Sub ConServidor()
+        If _servidor IsNot Nothing Then Return
+        _servidor = New SqlServerStandIn.Servidor(0)
+        _servidor.Iniciar()
+        renmeRa.Conexiones.CadenaConexion = "Data Source=127.0.0.1," & _servidor.Puerto & ";Initial Catalog=renmeRa;User ID=pruebas;Password=pruebas;"
+    End Sub
+
+    ''' <summary>The control of that name on the form, for those the designer declares Private.</summary>
+    Public Function Buscar(Of T As Control)(frm As Form, nombre As String) As T
+        Return CType(frm.Controls.Find(nombre, True).Single(), T)
+    End Function
+
+    ''' <summary>
+    ''' Runs accion; each message box it shows is answered with the button boton. Returns their texts.
+    ''' </summary>
+    Public Function Mensajes(accion As Action, Optional boton As String = "OK") As List(Of String)
+        Dim textos As New List(Of String)
+        Dim texto = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic).GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Using reloj As New Timer With {.Interval = 50}
+            AddHandler reloj.Tick,
+                Sub()
+                    For Each caja In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                        textos.Add(CStr(texto.GetValue(caja)))
+                        caja.Controls.OfType(Of Button).First(Function(b) b.Text = boton).PerformClick()
+                    Next
+                End Sub
+            reloj.Start()
+            accion()
+        End Using
+        Return textos
+    End Function
+
+End Module
