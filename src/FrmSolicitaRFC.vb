@@ -131,17 +131,17 @@ Public Class FrmSolicitaRFC
         ' Columns are positional: 0 RFC, 1 use (cfdi), 2 tax regime, 3 payment form, 4 payment
         ' method. At least one row is required or Rows(0) throws.
         txtRFC.Text = dtInfo.Rows(0)(0).ToString
-        If Not IsDBNull(dtInfo.Rows(0)(1)) AndAlso Not String.IsNullOrEmpty(dtInfo.Rows(0)(1).ToString) Then
-            cmb_cfdi.SelectedValue = dtInfo.Rows(0)(1).ToString
-        End If
         If Not IsDBNull(dtInfo.Rows(0)(2)) AndAlso Not String.IsNullOrEmpty(dtInfo.Rows(0)(2).ToString) Then
             cmb_regFiscal.SelectedValue = dtInfo.Rows(0)(2).ToString
         End If
-        If Not IsDBNull(dtInfo.Rows(0)(3)) AndAlso Not String.IsNullOrEmpty(dtInfo.Rows(0)(3).ToString) Then
-            cmb_FormaPago.SelectedValue = dtInfo.Rows(0)(3).ToString
+        If Not IsDBNull(dtInfo.Rows(0)(1)) AndAlso Not String.IsNullOrEmpty(dtInfo.Rows(0)(1).ToString) Then
+            cmb_cfdi.SelectedValue = dtInfo.Rows(0)(1).ToString
         End If
         If Not IsDBNull(dtInfo.Rows(0)(4)) AndAlso Not String.IsNullOrEmpty(dtInfo.Rows(0)(4).ToString) Then
             cmb_MetPago.SelectedValue = dtInfo.Rows(0)(4).ToString
+        End If
+        If Not IsDBNull(dtInfo.Rows(0)(3)) AndAlso Not String.IsNullOrEmpty(dtInfo.Rows(0)(3).ToString) Then
+            cmb_FormaPago.SelectedValue = dtInfo.Rows(0)(3).ToString
         End If
     End Sub
 

@@ -13,7 +13,9 @@ Module Inicio
         End If
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
-        Application.Run(CType(Activator.CreateInstance(pantalla), Form))
+        Dim forma = CType(Activator.CreateInstance(pantalla), Form)
+        If args.Length > 1 AndAlso TypeOf forma Is FrmSolicitaRFC Then CType(forma, FrmSolicitaRFC).Movimiento = args(1)
+        Application.Run(forma)
     End Sub
 
 End Module
