@@ -16,4 +16,38 @@ Module Conexiones
         Return cnn
     End Function
 
+    ''' <summary>Fills the list with the regions as "NN NAME"; conexion is used when given, else one is opened.</summary>
+    Public Sub RellenarListaRegiones(lista As ListBox, conexion As SqlConnection)
+        RellenarLista(lista, "dbo.ListaRegiones", Nothing, conexion)
+    End Sub
+
+    ''' <summary>Fills the list with the zones of the regions whose keys are in the table, as "NN NAME".</summary>
+    Public Sub RellenarListaZonas(lista As ListBox, regiones As DataTable, conexion As SqlConnection)
+        RellenarLista(lista, "dbo.ListaZonas", regiones, conexion)
+    End Sub
+
+    Private Sub RellenarLista(lista As ListBox, procedimiento As String, regiones As DataTable, conexion As SqlConnection)
+        lista.Items.Clear()
+        Dim cnn = If(conexion, Glb_cnnServer())
+        Try
+            Using cmd As New SqlCommand(procedimiento, cnn) With {.CommandType = CommandType.StoredProcedure}
+                If regiones IsNot Nothing Then cmd.Parameters.AddWithValue("@Regiones", regiones)
+                Using lector = cmd.ExecuteReader()
+                    Do While lector.Read()
+                        lista.Items.Add(String.Format("{0:00} {1}", lector(0), lector(1)))
+                    Loop
+                End Using
+            End Using
+        Finally
+            If conexion Is Nothing Then cnn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>The month, a Spanish name in capitals or its number, as 1-12; 0 when it is neither.</summary>
+    Public Function NumMes(mes As String) As Integer
+        Dim numero As Integer
+        If Integer.TryParse(mes, numero) Then Return numero
+        Return Array.IndexOf({"ENERO", "FEBRERO", "MARZO", "ABRIL", "MAYO", "JUNIO", "JULIO", "AGOSTO", "SEPTIEMBRE", "OCTUBRE", "NOVIEMBRE", "DICIEMBRE"}, mes.Trim()) + 1
+    End Function
+
 End Module

@@ -40,4 +40,20 @@ Public Module Pantallas
         Return textos
     End Function
 
+    ''' <summary>Runs accion; each form of type T that it shows (a dialog too) is closed. Returns how many were shown.</summary>
+    Public Function Dialogos(Of T As Form)(accion As Action) As Integer
+        Dim vistos As New HashSet(Of Form)
+        Using reloj As New Timer With {.Interval = 50}
+            AddHandler reloj.Tick,
+                Sub()
+                    For Each dialogo In Application.OpenForms.OfType(Of T)().Where(Function(f) f.Visible AndAlso vistos.Add(f)).ToList()
+                        dialogo.Close()
+                    Next
+                End Sub
+            reloj.Start()
+            accion()
+        End Using
+        Return vistos.Count
+    End Function
+
 End Module
