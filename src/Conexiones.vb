@@ -50,4 +50,47 @@ Module Conexiones
         Return Array.IndexOf({"ENERO", "FEBRERO", "MARZO", "ABRIL", "MAYO", "JUNIO", "JULIO", "AGOSTO", "SEPTIEMBRE", "OCTUBRE", "NOVIEMBRE", "DICIEMBRE"}, mes.Trim()) + 1
     End Function
 
+    ''' <summary>Fills the list with the employees of the regions whose keys are in the table, as "NNNN NAME".</summary>
+    Public Sub RellenarListaVendedoresxRegion(lista As ListBox, regiones As DataTable)
+        lista.Items.Clear()
+        Using cnn = Glb_cnnServer(), cmd As New SqlCommand("dbo.ListaVendedoresxRegion", cnn) With {.CommandType = CommandType.StoredProcedure}
+            cmd.Parameters.AddWithValue("@Regiones", regiones)
+            Using lector = cmd.ExecuteReader()
+                Do While lector.Read()
+                    lista.Items.Add(String.Format("{0:0000} {1}", lector(0), lector(1)))
+                Loop
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Sales, collections and commissions of the employees in the table for that year and month, one row each.</summary>
+    Public Function COM_SPR_Comisiones_VtasPorAgente_Gral(empleados As DataTable, ejercicio As Integer, mes As Integer) As SqlDataReader
+        Dim cmd As New SqlCommand("dbo.COM_SPR_Comisiones_VtasPorAgente_Gral", Glb_cnnServer()) With {.CommandType = CommandType.StoredProcedure}
+        cmd.Parameters.AddWithValue("@Empleados", empleados)
+        cmd.Parameters.AddWithValue("@Ejercicio", ejercicio)
+        cmd.Parameters.AddWithValue("@Mes", mes)
+        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+    End Function
+
+    ''' <summary>The payments that the employee collected in that year and month, with their invoices.</summary>
+    Public Function COM_SPR_Comisiones_VtasPorAgente_Det(idEmpleado As Integer, ejercicio As Integer, mes As Integer) As SqlDataReader
+        Dim cmd As New SqlCommand("dbo.COM_SPR_Comisiones_VtasPorAgente_Det", Glb_cnnServer()) With {.CommandType = CommandType.StoredProcedure}
+        cmd.Parameters.AddWithValue("@IdEmpleado", idEmpleado)
+        cmd.Parameters.AddWithValue("@Ejercicio", ejercicio)
+        cmd.Parameters.AddWithValue("@Mes", mes)
+        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+    End Function
+
+    ''' <summary>The date as dd/MM/yyyy (opcion 0, the one the screens use); "" when it is NULL.</summary>
+    Public Function Pub_Muestra_Fecha(fecha As Object, opcion As Integer) As String
+        If fecha Is Nothing OrElse IsDBNull(fecha) Then Return ""
+        Return CDate(fecha).ToString("dd/MM/yyyy")
+    End Function
+
+    ''' <summary>Exports the grid to Excel as a formatted table.</summary>
+    Public Sub Exporta_a_Excel(grid As DataGridView)
+        Dim formatos As New clase_FormatosExcel()
+        formatos.ExportarGridAExcelConFormaTabla(grid)
+    End Sub
+
 End Module

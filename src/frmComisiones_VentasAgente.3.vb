@@ -194,7 +194,7 @@ Partial Public Class frmComisiones_VentasAgente
     ''' boxes are filled from that row before its payment detail is loaded and the detail tab is
     ''' shown.
     ''' </summary>
-    Private Sub dgGral_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgGral.CellContentDoubleClick
+    Private Sub dgGral_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgGral.CellDoubleClick
 
         If ((Me.dgGral.CurrentCell.RowIndex <= (Me.dgGral.Rows.Count - 1)) And dgGral.Rows.Count >= 1) Then
             ' This is the row of the current cell, not e.RowIndex. The cell text is converted
@@ -269,7 +269,6 @@ Partial Public Class frmComisiones_VentasAgente
                                    Trim(miDR.Item("TipoCuenta")),
                                    CDbl(miDR.Item("VolumenLtsVenta")),
                                    CDbl(miDR.Item("ImporteVenta")),
-                                   CDbl(miDR.Item("VolumenLtsCobrado")),
                                    CDbl(miDR.Item("ImporteCobrado")))
 
 

@@ -34,4 +34,18 @@ Module Regiones
         Next
         Return resultado
     End Function
+
+    ''' <summary>The employees of the zones of the regions in the first column of @Regiones: Id_Empleado, Nombre.</summary>
+    <Procedimiento("dbo.ListaVendedoresxRegion")>
+    Function ListaVendedoresxRegion(p As Parametros) As List(Of DataTable)
+        Dim regionesPedidas = Claves(p("Regiones"))
+        Dim zonas = Datos.Tabla("Zonas").Rows.Cast(Of DataRow)().Where(Function(z) regionesPedidas.Contains(CInt(z("Id_Region")))).Select(Function(z) CInt(z("Id_Zona"))).ToList()
+        Dim resultado As New DataTable()
+        resultado.Columns.Add("Id_Empleado", GetType(Integer))
+        resultado.Columns.Add("Nombre", GetType(String))
+        For Each empleado In Datos.Tabla("Empleados").Select("", "Id_Empleado")
+            If zonas.Contains(CInt(empleado("Id_Zona"))) Then resultado.Rows.Add(empleado("Id_Empleado"), empleado("Nombre"))
+        Next
+        Return New List(Of DataTable) From {resultado}
+    End Function
 End Module
