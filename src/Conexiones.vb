@@ -93,4 +93,23 @@ Module Conexiones
         formatos.ExportarGridAExcelConFormaTabla(grid)
     End Sub
 
+    ''' <summary>The seven measures (objective, actual, weighted percentage), collections, commission and salary of the employees in the table for that year and month.</summary>
+    Public Function COM_SPR_Comisiones_VtasPorAgente_Gral_Kpis(empleados As DataTable, ejercicio As Integer, mes As Integer) As SqlDataReader
+        Dim cmd As New SqlCommand("dbo.COM_SPR_Comisiones_VtasPorAgente_Gral_Kpis", Glb_cnnServer()) With {.CommandType = CommandType.StoredProcedure}
+        cmd.Parameters.AddWithValue("@Empleados", empleados)
+        cmd.Parameters.AddWithValue("@Ejercicio", ejercicio)
+        cmd.Parameters.AddWithValue("@Mes", mes)
+        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+    End Function
+
+    ''' <summary>The records behind one measure (opcion 1-7, in the dashboard's order) of the employee in that year and month.</summary>
+    Public Function COM_SPR_Comisiones_VtasPorAgente_Gral_Detalle(idEmpleado As Integer, ejercicio As Integer, mes As Integer, opcion As Integer) As SqlDataReader
+        Dim cmd As New SqlCommand("dbo.COM_SPR_Comisiones_VtasPorAgente_Gral_Detalle", Glb_cnnServer()) With {.CommandType = CommandType.StoredProcedure}
+        cmd.Parameters.AddWithValue("@IdEmpleado", idEmpleado)
+        cmd.Parameters.AddWithValue("@Ejercicio", ejercicio)
+        cmd.Parameters.AddWithValue("@Mes", mes)
+        cmd.Parameters.AddWithValue("@Opcion", opcion)
+        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+    End Function
+
 End Module

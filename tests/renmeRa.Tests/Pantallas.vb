@@ -56,4 +56,29 @@ Public Module Pantallas
         Return vistos.Count
     End Function
 
+    ''' <summary>
+    ''' Runs accion; the first form of type T that it shows (a dialog too) is handed to enDialogo and then closed.
+    ''' A failure inside enDialogo is raised once accion returns.
+    ''' </summary>
+    Public Sub ConDialogo(Of T As Form)(accion As Action, enDialogo As Action(Of T))
+        Dim fallo As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
+        Using reloj As New Timer With {.Interval = 50}
+            AddHandler reloj.Tick,
+                Sub()
+                    Dim dialogo = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                    If dialogo Is Nothing Then Return
+                    reloj.Stop()
+                    Try
+                        enDialogo(dialogo)
+                    Catch ex As Exception
+                        fallo = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
+                    End Try
+                    dialogo.Close()
+                End Sub
+            reloj.Start()
+            accion()
+        End Using
+        fallo?.Throw()
+    End Sub
+
 End Module
