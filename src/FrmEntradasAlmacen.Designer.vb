@@ -499,7 +499,7 @@ Partial Class FrmEntradasAlmacen
         Me.Col_COSTONETO.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
         Me.Col_COSTONETO.DataPropertyName = "COSTONETO"
         Me.Col_COSTONETO.HeaderText = "COSTO NETO"
-        Me.Col_COSTONETO.Name = "Col_COSTONETO"
+        Me.Col_COSTONETO.Name = "Col_CostoNeto"
         Me.Col_COSTONETO.Width = 94
         '
         'Col_Total

@@ -29,8 +29,8 @@ L0:
         FormateaGrid()
         pubRellenarCboSucursales(CmbSucursal, False, Glb_TipoSucursales_Contabilidad)
 
-        CboEjercicioConsulta.Text = Date.Now.Year
-        CboMesConsulta.Text = Date.Now.Month
+        If CboEjercicioConsulta.Text = "" Then CboEjercicioConsulta.Text = Date.Now.Year
+        If CboMesConsulta.Text = "" Then CboMesConsulta.Text = Date.Now.Month
 
         CargaDivisiones(CboDivisionConsulta, True)
         CargaDepartamentos(CboDeptoConsulta, "", True)

@@ -1,0 +1,17 @@
+Imports System.Configuration
+
+''' <summary>
+''' The working company's values, from App.config's appSettings, and the report being shown.
+''' </summary>
+Module NetVariables
+
+    Public Glb_Id_Empresa As String = ConfigurationManager.AppSettings("Glb_Id_Empresa")
+    ''' <summary>The type of the branches that accounting works with (Sucursales.Tipo).</summary>
+    Public Glb_TipoSucursales_Contabilidad As String = ConfigurationManager.AppSettings("Glb_TipoSucursales_Contabilidad")
+    Public Glb_DomicilioEmpresa As String = ConfigurationManager.AppSettings("Glb_DomicilioEmpresa")
+    ''' <summary>The folder of the .rpt files; each program keeps its reports in a subfolder.</summary>
+    Public GlbRutaAccesoReportes As String = ConfigurationManager.AppSettings("GlbRutaAccesoReportes")
+    ''' <summary>The .rpt file of the report being shown.</summary>
+    Public NombreReporteCrystal As String = ""
+
+End Module
