@@ -65,20 +65,12 @@ Module Conexiones
 
     ''' <summary>Sales, collections and commissions of the employees in the table for that year and month, one row each.</summary>
     Public Function COM_SPR_Comisiones_VtasPorAgente_Gral(empleados As DataTable, ejercicio As Integer, mes As Integer) As SqlDataReader
-        Dim cmd As New SqlCommand("dbo.COM_SPR_Comisiones_VtasPorAgente_Gral", Glb_cnnServer()) With {.CommandType = CommandType.StoredProcedure}
-        cmd.Parameters.AddWithValue("@Empleados", empleados)
-        cmd.Parameters.AddWithValue("@Ejercicio", ejercicio)
-        cmd.Parameters.AddWithValue("@Mes", mes)
-        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+        Return LeeSP("dbo.COM_SPR_Comisiones_VtasPorAgente_Gral", "@Empleados", empleados, "@Ejercicio", ejercicio, "@Mes", mes)
     End Function
 
     ''' <summary>The payments that the employee collected in that year and month, with their invoices.</summary>
     Public Function COM_SPR_Comisiones_VtasPorAgente_Det(idEmpleado As Integer, ejercicio As Integer, mes As Integer) As SqlDataReader
-        Dim cmd As New SqlCommand("dbo.COM_SPR_Comisiones_VtasPorAgente_Det", Glb_cnnServer()) With {.CommandType = CommandType.StoredProcedure}
-        cmd.Parameters.AddWithValue("@IdEmpleado", idEmpleado)
-        cmd.Parameters.AddWithValue("@Ejercicio", ejercicio)
-        cmd.Parameters.AddWithValue("@Mes", mes)
-        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+        Return LeeSP("dbo.COM_SPR_Comisiones_VtasPorAgente_Det", "@IdEmpleado", idEmpleado, "@Ejercicio", ejercicio, "@Mes", mes)
     End Function
 
     ''' <summary>The date as dd/MM/yyyy (opcion 0, the one the screens use); "" when it is NULL.</summary>
@@ -95,21 +87,66 @@ Module Conexiones
 
     ''' <summary>The seven measures (objective, actual, weighted percentage), collections, commission and salary of the employees in the table for that year and month.</summary>
     Public Function COM_SPR_Comisiones_VtasPorAgente_Gral_Kpis(empleados As DataTable, ejercicio As Integer, mes As Integer) As SqlDataReader
-        Dim cmd As New SqlCommand("dbo.COM_SPR_Comisiones_VtasPorAgente_Gral_Kpis", Glb_cnnServer()) With {.CommandType = CommandType.StoredProcedure}
-        cmd.Parameters.AddWithValue("@Empleados", empleados)
-        cmd.Parameters.AddWithValue("@Ejercicio", ejercicio)
-        cmd.Parameters.AddWithValue("@Mes", mes)
-        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+        Return LeeSP("dbo.COM_SPR_Comisiones_VtasPorAgente_Gral_Kpis", "@Empleados", empleados, "@Ejercicio", ejercicio, "@Mes", mes)
     End Function
 
     ''' <summary>The records behind one measure (opcion 1-7, in the dashboard's order) of the employee in that year and month.</summary>
     Public Function COM_SPR_Comisiones_VtasPorAgente_Gral_Detalle(idEmpleado As Integer, ejercicio As Integer, mes As Integer, opcion As Integer) As SqlDataReader
-        Dim cmd As New SqlCommand("dbo.COM_SPR_Comisiones_VtasPorAgente_Gral_Detalle", Glb_cnnServer()) With {.CommandType = CommandType.StoredProcedure}
-        cmd.Parameters.AddWithValue("@IdEmpleado", idEmpleado)
-        cmd.Parameters.AddWithValue("@Ejercicio", ejercicio)
-        cmd.Parameters.AddWithValue("@Mes", mes)
-        cmd.Parameters.AddWithValue("@Opcion", opcion)
+        Return LeeSP("dbo.COM_SPR_Comisiones_VtasPorAgente_Gral_Detalle", "@IdEmpleado", idEmpleado, "@Ejercicio", ejercicio, "@Mes", mes, "@Opcion", opcion)
+    End Function
+    ''' <summary>Compulsa of warehouse and ledger balances per family, for the company and branch in the year and month.</summary>
+    Public Function SP_COMPULSA_ALM_CONTA_A(empresa As String, sucursal As String, ejercicio As String, mes As Integer) As SqlDataReader
+        Return LeeSP("SP_COMPULSA_ALM_CONTA_A", "@Id_Empresa", empresa, "@Id_Sucursal", sucursal, "@Ejercicio", ejercicio, "@Mes", mes)
+    End Function
+
+    ''' <summary>Warehouse receipts of the company, branch and month; an empty division, department or family takes all.</summary>
+    Public Function ALM_SP_Entradas(empresa As String, sucursal As String, ejercicio As String, mes As Integer, division As String, depto As String, familia As String) As SqlDataReader
+        Return LeeSP("ALM_SP_Entradas", "@Id_Empresa", empresa, "@Id_Sucursal", sucursal, "@Ejercicio", ejercicio, "@Mes", mes,
+                     "@Division", division, "@Depto", depto, "@Familia", familia)
+    End Function
+
+    ''' <summary>The company's branches of that type; todas adds "TODAS" first.</summary>
+    Public Sub pubRellenarCboSucursales(combo As ComboBox, todas As Boolean, tipo As String)
+        LlenaCombo(combo, todas, LeeSP("CAT_SP_Sucursales", "@Id_Empresa", Glb_Id_Empresa, "@Tipo", tipo))
+    End Sub
+
+    Public Sub CargaDivisiones(combo As ComboBox, todas As Boolean)
+        LlenaCombo(combo, todas, LeeSP("ALM_SP_Divisiones"))
+    End Sub
+
+    ''' <summary>The departments of the division; an empty division takes all.</summary>
+    Public Sub CargaDepartamentos(combo As ComboBox, division As String, todas As Boolean)
+        LlenaCombo(combo, todas, LeeSP("ALM_SP_Departamentos", "@Division", division))
+    End Sub
+
+    ''' <summary>The families of the division and department; an empty one takes all.</summary>
+    Public Sub CargaFamilias(combo As ComboBox, division As String, depto As String, todas As Boolean)
+        LlenaCombo(combo, todas, LeeSP("ALM_SP_Familias", "@Division", division, "@Depto", depto))
+    End Sub
+
+    ''' <summary>The reader of the stored procedure, with the parameters as name, value pairs; it closes its connection.</summary>
+    Private Function LeeSP(nombre As String, ParamArray parametros() As Object) As SqlDataReader
+        Dim cmd As New SqlCommand(nombre, Glb_cnnServer()) With {.CommandType = CommandType.StoredProcedure}
+        For i = 0 To parametros.Length - 1 Step 2
+            cmd.Parameters.AddWithValue(parametros(i), If(parametros(i + 1), DBNull.Value))
+        Next
         Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
     End Function
+
+    ''' <summary>Fills the combo: Clave is the value, "Clave Descripcion" the text; todas adds "TODAS" (value "") first.</summary>
+    Private Sub LlenaCombo(combo As ComboBox, todas As Boolean, dr As SqlDataReader)
+        Dim dt As New DataTable()
+        dt.Columns.Add("Clave", GetType(String))
+        dt.Columns.Add("Descripcion", GetType(String))
+        If todas Then dt.Rows.Add("", "TODAS")
+        Using dr
+            While dr.Read()
+                dt.Rows.Add(dr("Clave").ToString(), dr("Clave").ToString() & " " & dr("Descripcion").ToString())
+            End While
+        End Using
+        combo.DisplayMember = "Descripcion"
+        combo.ValueMember = "Clave"
+        combo.DataSource = dt
+    End Sub
 
 End Module

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Helpers that the screens share for their filter lists.
+''' Helpers that the screens share for their filter lists and buttons.
 ''' </summary>
 Module VOficina
 
@@ -13,6 +13,12 @@ Module VOficina
         For i = 0 To lista.Items.Count - 1
             lista.SetSelected(i, True)
         Next
+    End Sub
+
+    ''' <summary>Shows the button ready to be clicked.</summary>
+    Public Sub btnMostrar(boton As Button)
+        boton.Visible = True
+        boton.Enabled = True
     End Sub
 
 End Module
