@@ -1,5 +1,9 @@
 Imports System.Configuration
 Imports System.Data.SqlClient
+Imports System.Drawing.Imaging
+Imports System.Globalization
+Imports System.IO
+Imports QRCoder
 
 ''' <summary>
 ''' The database's connection and the calls of its stored procedures.
@@ -26,12 +30,12 @@ Module Conexiones
         RellenarLista(lista, "dbo.ListaZonas", regiones, conexion)
     End Sub
 
-    Private Sub RellenarLista(lista As ListBox, procedimiento As String, regiones As DataTable, conexion As SqlConnection)
+    Private Sub RellenarLista(lista As ListBox, procedimiento As String, regiones As DataTable, conexion As SqlConnection, Optional parametro As String = "@Regiones")
         lista.Items.Clear()
         Dim cnn = If(conexion, Glb_cnnServer())
         Try
             Using cmd As New SqlCommand(procedimiento, cnn) With {.CommandType = CommandType.StoredProcedure}
-                If regiones IsNot Nothing Then cmd.Parameters.AddWithValue("@Regiones", regiones)
+                If regiones IsNot Nothing Then cmd.Parameters.AddWithValue(parametro, regiones)
                 Using lector = cmd.ExecuteReader()
                     Do While lector.Read()
                         lista.Items.Add(String.Format("{0:00} {1}", lector(0), lector(1)))
@@ -125,7 +129,7 @@ Module Conexiones
     End Sub
 
     ''' <summary>The reader of the stored procedure, with the parameters as name, value pairs; it closes its connection.</summary>
-    Private Function LeeSP(nombre As String, ParamArray parametros() As Object) As SqlDataReader
+    Friend Function LeeSP(nombre As String, ParamArray parametros() As Object) As SqlDataReader
         Dim cmd As New SqlCommand(nombre, Glb_cnnServer()) With {.CommandType = CommandType.StoredProcedure}
         For i = 0 To parametros.Length - 1 Step 2
             cmd.Parameters.AddWithValue(parametros(i), If(parametros(i + 1), DBNull.Value))
@@ -134,7 +138,7 @@ Module Conexiones
     End Function
 
     ''' <summary>Fills the combo: Clave is the value, "Clave Descripcion" the text; todas adds "TODAS" (value "") first.</summary>
-    Private Sub LlenaCombo(combo As ComboBox, todas As Boolean, dr As SqlDataReader)
+    Friend Sub LlenaCombo(combo As ComboBox, todas As Boolean, dr As SqlDataReader)
         Dim dt As New DataTable()
         dt.Columns.Add("Clave", GetType(String))
         dt.Columns.Add("Descripcion", GetType(String))
@@ -148,5 +152,107 @@ Module Conexiones
         combo.ValueMember = "Clave"
         combo.DataSource = dt
     End Sub
+
+    ''' <summary>Fills the list with the branches of the zones whose keys are in the table, as "NN NAME".</summary>
+    Public Sub RellenarListaSucursales(lista As ListBox, zonas As DataTable, conexion As SqlConnection)
+        RellenarLista(lista, "dbo.ListaSucursales", zonas, conexion, "@Zonas")
+    End Sub
+
+    ''' <summary>Adds the segments or the channels (tipo "SEGMENTO" or "CANAL") to the list as "NN NAME"; limpiar empties it first.</summary>
+    Public Sub pubRellenarSegmentosCanalaes(lista As ListBox, tipo As String, limpiar As Boolean)
+        If limpiar Then lista.Items.Clear()
+        Using dr = LeeSP("dbo.ListaSegmentosCanales", "@Tipo", tipo)
+            While dr.Read()
+                lista.Items.Add(dr(0).ToString() & " " & dr(1).ToString())
+            End While
+        End Using
+    End Sub
+
+    ''' <summary>The day's start (opcion 1) or end (opcion 2) as yyyyMMdd HH:mm:ss, the text SQL Server reads in any language.</summary>
+    Public Function Pub_FechayHora_Str(fecha As Date, opcion As Integer) As String
+        Return fecha.ToString(If(opcion = 2, "yyyyMMdd 23:59:59", "yyyyMMdd 00:00:00"), CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>Invoice lines of the segments, channels and branches in the tables (items "NN NAME"), the client (empty or 0: all), the currency and the dates.</summary>
+    Public Function CLI_SP_RPT_VENTAS_DIARIAS_DET(segmentos As DataTable, canales As DataTable, sucursales As DataTable, cliente As String, moneda As String, fechaIni As String, fechaFin As String) As SqlDataReader
+        Return LeeSP("dbo.CLI_SP_RPT_VENTAS_DIARIAS_DET", "@Segmentos", segmentos, "@Canales", canales, "@Sucursales", sucursales,
+                     "@Id_Cliente", cliente, "@Moneda", moneda, "@FechaIni", fechaIni, "@FechaFin", fechaFin)
+    End Function
+
+    ''' <summary>Looks the client up; his name is left in Glb_NombreCliente, "" when there is none.</summary>
+    Public Sub CLI_SP_TraerDatosxCliente(idCliente As String)
+        Using dr = LeeSP("dbo.CLI_SP_TraerDatosxCliente", "@Id_Cliente", idCliente)
+            Glb_NombreCliente = If(dr.Read(), dr("Nombre").ToString(), "")
+        End Using
+    End Sub
+
+    ''' <summary>The lines of the invoice of that movement with its stamp data, totals and the text of its QR code (cbb).</summary>
+    Public Function SP_ReporteCFDI_33_A(movimiento As Object) As SqlDataReader
+        Return LeeSP("dbo.SP_ReporteCFDI_33_A", "@Movimiento", movimiento)
+    End Function
+
+    ''' <summary>Selects the box's text so that typing replaces it.</summary>
+    Public Sub pubResalta(caja As TextBoxBase)
+        caja.SelectAll()
+    End Sub
+
+    ''' <summary>SortCompare of the grids: numbers and dd/MM/yyyy dates are ordered as such, anything else as text.</summary>
+    Public Sub OrdenaGrid(sender As Object, e As DataGridViewSortCompareEventArgs)
+        Dim texto1 = Convert.ToString(e.CellValue1), texto2 = Convert.ToString(e.CellValue2)
+        Dim numero1, numero2 As Decimal
+        Dim fecha1, fecha2 As Date
+        If Decimal.TryParse(texto1, numero1) AndAlso Decimal.TryParse(texto2, numero2) Then
+            e.SortResult = numero1.CompareTo(numero2)
+        ElseIf Date.TryParseExact(texto1, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, fecha1) AndAlso
+               Date.TryParseExact(texto2, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, fecha2) Then
+            e.SortResult = fecha1.CompareTo(fecha2)
+        Else
+            e.SortResult = String.Compare(texto1, texto2, StringComparison.CurrentCulture)
+        End If
+        e.Handled = True
+    End Sub
+
+    ''' <summary>
+    ''' The amount in Spanish words in capitals with the cents as NN/100 and the currency:
+    ''' "MIL DOSCIENTOS TREINTA Y CUATRO PESOS 56/100 M.N." (MXN), "... DOLARES 56/100 USD" (USD).
+    ''' </summary>
+    Public Function NumeroaPesos(importe As Object, moneda As String) As String
+        Dim cantidad = Math.Round(CDec(importe), 2)
+        Dim enteros = CLng(Decimal.Truncate(cantidad))
+        Dim letras = If(enteros = 0, "CERO", EnLetras(enteros))
+        If enteros Mod 1000000 = 0 AndAlso enteros > 0 Then letras &= " DE"
+        Dim dolares = moneda.Trim().ToUpper() = "USD"
+        Return String.Format("{0} {1} {2:00}/100 {3}", letras, If(dolares, "DOLARES", "PESOS"), CInt((cantidad - enteros) * 100), If(dolares, "USD", "M.N."))
+    End Function
+
+    ''' <summary>The number (1 or more) in words, with "UN" as it stands before a noun.</summary>
+    Private Function EnLetras(n As Long) As String
+        Dim unidades = {"", "UN", "DOS", "TRES", "CUATRO", "CINCO", "SEIS", "SIETE", "OCHO", "NUEVE", "DIEZ", "ONCE", "DOCE", "TRECE", "CATORCE",
+                        "QUINCE", "DIECISEIS", "DIECISIETE", "DIECIOCHO", "DIECINUEVE", "VEINTE", "VEINTIUN", "VEINTIDOS", "VEINTITRES",
+                        "VEINTICUATRO", "VEINTICINCO", "VEINTISEIS", "VEINTISIETE", "VEINTIOCHO", "VEINTINUEVE"}
+        Dim decenas = {"", "", "", "TREINTA", "CUARENTA", "CINCUENTA", "SESENTA", "SETENTA", "OCHENTA", "NOVENTA"}
+        Dim centenas = {"", "CIENTO", "DOSCIENTOS", "TRESCIENTOS", "CUATROCIENTOS", "QUINIENTOS", "SEISCIENTOS", "SETECIENTOS", "OCHOCIENTOS", "NOVECIENTOS"}
+        If n >= 1000000 Then Return (If(n < 2000000, "UN MILLON", EnLetras(n \ 1000000) & " MILLONES") & " " & EnLetras(n Mod 1000000)).Trim()
+        If n >= 1000 Then Return (If(n < 2000, "MIL", EnLetras(n \ 1000) & " MIL") & " " & EnLetras(n Mod 1000)).Trim()
+        If n = 100 Then Return "CIEN"
+        If n >= 100 Then Return (centenas(n \ 100) & " " & EnLetras(n Mod 100)).Trim()
+        If n >= 30 Then Return decenas(n \ 10) & If(n Mod 10 > 0, " Y " & unidades(n Mod 10), "")
+        Return unidades(n)
+    End Function
+
+    ''' <summary>A QR code image of the text.</summary>
+    Public Function GeneraQR(texto As String) As Bitmap
+        Using generador As New QRCodeGenerator(), datos = generador.CreateQrCode(texto, QRCodeGenerator.ECCLevel.M), codigo As New QRCode(datos)
+            Return codigo.GetGraphic(4)
+        End Using
+    End Function
+
+    ''' <summary>The image as PNG bytes, as a report's picture field takes them.</summary>
+    Public Function imgToByteConverter(imagen As Image) As Byte()
+        Using ms As New MemoryStream()
+            imagen.Save(ms, ImageFormat.Png)
+            Return ms.ToArray()
+        End Using
+    End Function
 
 End Module

@@ -48,4 +48,17 @@ Module Regiones
         Next
         Return New List(Of DataTable) From {resultado}
     End Function
+
+    ''' <summary>The branches of the zones whose keys are in the first column of @Zonas: Id_Sucursal, Sucursal.</summary>
+    <Procedimiento("dbo.ListaSucursales")>
+    Function ListaSucursales(p As Parametros) As List(Of DataTable)
+        Dim zonasPedidas = Claves(p("Zonas"))
+        Dim resultado As New DataTable()
+        resultado.Columns.Add("Id_Sucursal", GetType(String))
+        resultado.Columns.Add("Sucursal", GetType(String))
+        For Each sucursal In Datos.Tabla("Sucursales").Select("", "Id_Sucursal")
+            If zonasPedidas.Contains(CInt(sucursal("Id_Zona"))) Then resultado.Rows.Add(sucursal("Id_Sucursal"), sucursal("Sucursal"))
+        Next
+        Return New List(Of DataTable) From {resultado}
+    End Function
 End Module
