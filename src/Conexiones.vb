@@ -255,4 +255,23 @@ Module Conexiones
         End Using
     End Function
 
+    ''' <summary>Per branch (sucursal "0": all; porSucursal 0: all as one) and ledger account: the debit and credit of the client's invoices in the currency and dates, the ledger's, and their differences.</summary>
+    Public Function CONTA_SP_COMPULSA_CTAS_CLI_DET(sucursal As String, cliente As String, moneda As String, fechaIni As String, fechaFin As String, porSucursal As Integer) As SqlDataReader
+        Return LeeSP("dbo.CONTA_SP_COMPULSA_CTAS_CLI_DET", "@Id_Sucursal", sucursal, "@Id_Cliente", cliente, "@Moneda", moneda,
+                     "@FechaIni", fechaIni, "@FechaFin", fechaFin, "@DetPorSucursal", porSucursal)
+    End Function
+
+    ''' <summary>The invoice lines of the branch ("0": all), client, currency and dates, each with its sale and warehouse ledger entries.</summary>
+    Public Function CONTA_SP_COMPULSA_CTAS_CLI_DET_1(sucursal As String, cliente As String, moneda As String, fechaIni As String, fechaFin As String) As SqlDataReader
+        Return LeeSP("dbo.CONTA_SP_COMPULSA_CTAS_CLI_DET_1", "@Id_Sucursal", sucursal, "@Id_Cliente", cliente, "@Moneda", moneda,
+                     "@FechaIni", fechaIni, "@FechaFin", fechaFin)
+    End Function
+
+    ''' <summary>The client by the look-up of CLI_SP_TraerDatosxCliente: (0) "1" when he exists, else "0"; (1) his name. The currency and the other arguments don't change it.</summary>
+    Public Function TraeDatosCliente(idCliente As String, moneda As Object, ParamArray otros() As Object) As String()
+        Using dr = LeeSP("dbo.CLI_SP_TraerDatosxCliente", "@Id_Cliente", idCliente)
+            Return If(dr.Read(), {"1", dr("Nombre").ToString()}, {"0", ""})
+        End Using
+    End Function
+
 End Module

@@ -163,7 +163,7 @@ Module VentasDiarias
         Return llaves.Count = 0 OrElse llaves.Contains(CStr(valor))
     End Function
 
-    Private Function Fecha(texto As String) As DateTime
+    Friend Function Fecha(texto As String) As DateTime
         Return DateTime.ParseExact(texto.Trim(), "yyyyMMdd HH:mm:ss", CultureInfo.InvariantCulture)
     End Function
 
