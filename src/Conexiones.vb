@@ -30,7 +30,7 @@ Module Conexiones
         RellenarLista(lista, "dbo.ListaZonas", regiones, conexion)
     End Sub
 
-    Private Sub RellenarLista(lista As ListBox, procedimiento As String, regiones As DataTable, conexion As SqlConnection, Optional parametro As String = "@Regiones")
+    Private Sub RellenarLista(lista As ListBox, procedimiento As String, regiones As DataTable, conexion As SqlConnection, Optional parametro As String = "@Regiones", Optional formato As String = "{0:00} {1}")
         lista.Items.Clear()
         Dim cnn = If(conexion, Glb_cnnServer())
         Try
@@ -38,7 +38,7 @@ Module Conexiones
                 If regiones IsNot Nothing Then cmd.Parameters.AddWithValue(parametro, regiones)
                 Using lector = cmd.ExecuteReader()
                     Do While lector.Read()
-                        lista.Items.Add(String.Format("{0:00} {1}", lector(0), lector(1)))
+                        lista.Items.Add(String.Format(formato, lector(0), lector(1)))
                     Loop
                 End Using
             End Using
@@ -56,15 +56,7 @@ Module Conexiones
 
     ''' <summary>Fills the list with the employees of the regions whose keys are in the table, as "NNNN NAME".</summary>
     Public Sub RellenarListaVendedoresxRegion(lista As ListBox, regiones As DataTable)
-        lista.Items.Clear()
-        Using cnn = Glb_cnnServer(), cmd As New SqlCommand("dbo.ListaVendedoresxRegion", cnn) With {.CommandType = CommandType.StoredProcedure}
-            cmd.Parameters.AddWithValue("@Regiones", regiones)
-            Using lector = cmd.ExecuteReader()
-                Do While lector.Read()
-                    lista.Items.Add(String.Format("{0:0000} {1}", lector(0), lector(1)))
-                Loop
-            End Using
-        End Using
+        RellenarLista(lista, "dbo.ListaVendedoresxRegion", regiones, Nothing, formato:="{0:0000} {1}")
     End Sub
 
     ''' <summary>Sales, collections and commissions of the employees in the table for that year and month, one row each.</summary>

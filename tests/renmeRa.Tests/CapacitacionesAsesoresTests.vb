@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports SqlServerStandIn
 
 Public Class CapacitacionesAsesoresTests
@@ -17,7 +16,7 @@ Public Class CapacitacionesAsesoresTests
     ''' <summary>Selects the row and clicks its first cell, as a user does.</summary>
     Private Shared Sub Clic(grid As DataGridView, fila As Integer)
         grid.CurrentCell = grid.Rows(fila).Cells(0)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, fila)})
+        EventoCelda(grid, "CellClick", 0, fila)
     End Sub
 
     <Fact>

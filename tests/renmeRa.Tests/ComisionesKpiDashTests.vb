@@ -1,15 +1,6 @@
-Imports System.Reflection
 Imports SqlServerStandIn
 
 Public Class ComisionesKpiDashTests
-
-    Private Shared Function Columna(grid As DataGridView, nombre As String) As List(Of Object)
-        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(nombre).Value).ToList()
-    End Function
-
-    Private Shared Function Suma(grid As DataGridView, nombre As String) As Double
-        Return Columna(grid, nombre).Sum(Function(v) CDbl(v))
-    End Function
 
     Private Shared Function Ids(grid As DataGridView) As IEnumerable(Of Integer)
         Return Columna(grid, "Id_Empleado").Select(Function(v) CInt(v))
@@ -50,7 +41,7 @@ Public Class ComisionesKpiDashTests
             Dim fila = Ids(g).ToList().IndexOf(37)
             Dim agenda As New List(Of String), avisos As List(Of String) = Nothing
             ConDialogo(Of renmeRa.frmComision_modalDash)(
-                Sub() GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(1, fila)}),
+                Sub() EventoCelda(g, "CellDoubleClick", 1, fila),
                 Sub(modal)
                     ConDialogo(Of renmeRa.frmDetalleKPI)(Sub() modal.btnAgenda.PerformClick(), Sub(detalle) agenda.AddRange(Columna(detalle.dgv_detalle, "Concepto").Cast(Of String)))
                     avisos = Mensajes(Sub() modal.btnCapacitaciones.PerformClick())

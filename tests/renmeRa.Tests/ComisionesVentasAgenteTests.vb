@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports SqlServerStandIn
 
 Public Class ComisionesVentasAgenteTests
@@ -9,14 +8,6 @@ Public Class ComisionesVentasAgenteTests
 
     Private Shared Function DeNoviembre(fila As DataRow) As Boolean
         Return CDate(fila("Fecha")) >= #11/1/2026# AndAlso CDate(fila("Fecha")) < #12/1/2026#
-    End Function
-
-    Private Shared Function Columna(grid As DataGridView, nombre As String) As List(Of Object)
-        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(nombre).Value).ToList()
-    End Function
-
-    Private Shared Function Suma(grid As DataGridView, nombre As String) As Double
-        Return Columna(grid, nombre).Sum(Function(v) CDbl(v))
     End Function
 
     <Fact>
@@ -48,7 +39,7 @@ Public Class ComisionesVentasAgenteTests
                          {frm.PorcComCP.Text, frm.PorcComCC.Text, frm.PorcComCA.Text})
 
             g.CurrentCell = g.Rows(0).Cells("Nombre")
-            GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(1, 0)})
+            EventoCelda(g, "CellDoubleClick", 1, 0)
             Assert.Equal(1, frm.SSTab.SelectedIndex)
             Assert.Equal(CStr(g.Rows(0).Cells("Nombre").Value), frm.txtVendedor.Text)
             Assert.Equal(FormatCurrency(g.Rows(0).Cells("ImporteCobTotal").Value, 2), frm.txtDetImporteCob.Text)

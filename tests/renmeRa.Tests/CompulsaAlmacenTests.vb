@@ -1,16 +1,11 @@
-Imports System.Reflection
 Imports Excel = Microsoft.Office.Interop.Excel
 
 Public Class CompulsaAlmacenTests
 
-    Private Shared Function Columna(grid As DataGridView, nombre As String) As List(Of Object)
-        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(nombre).Value).ToList()
-    End Function
-
     ''' <summary>Clicks the cell's content as the mouse does: the grid raises CellContentClick.</summary>
     Private Shared Sub ClicEnCelda(grid As DataGridView, columna As String, fila As Integer)
         grid.CurrentCell = grid.Rows(fila).Cells(columna)
-        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(grid.Columns(columna).Index, fila)})
+        EventoCelda(grid, "CellContentClick", grid.Columns(columna).Index, fila)
     End Sub
 
     <Fact>

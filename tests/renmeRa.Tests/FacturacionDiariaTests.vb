@@ -4,10 +4,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 
 Public Class FacturacionDiariaTests
 
-    Private Shared Function Columna(grid As DataGridView, nombre As String) As List(Of Object)
-        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(nombre).Value).ToList()
-    End Function
-
     <Fact>
     Public Sub VentasConTotalesOrdenClienteYFacturaCFDI()
         ConServidor()

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Excel = Microsoft.Office.Interop.Excel
 
 Public Class MotivosCancelacionesTests
@@ -6,11 +5,6 @@ Public Class MotivosCancelacionesTests
     Private Shared Function Columna(frm As renmeRa.frmMotivosCancelaciones, indice As Integer) As List(Of Object)
         Return frm.dgv_detalle.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(indice).Value).ToList()
     End Function
-
-    ''' <summary>Raises the grid's CellDoubleClick on that row, as a double-click on it does.</summary>
-    Private Shared Sub DobleClic(frm As renmeRa.frmMotivosCancelaciones, fila As Integer)
-        GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.dgv_detalle, {New DataGridViewCellEventArgs(0, fila)})
-    End Sub
 
     Private Shared Function Abrir() As renmeRa.frmMotivosCancelaciones
         ConServidor()
@@ -33,7 +27,7 @@ Public Class MotivosCancelacionesTests
             Assert.Equal(motivos, puntos.Select(Function(p) p.AxisLabel))
             Assert.Equal({9.0, 5.0, 3.0, 3.0}, puntos.Select(Function(p) p.YValues(0)))
 
-            Assert.Empty(Mensajes(Sub() DobleClic(frm, 2)))
+            Assert.Empty(Mensajes(Sub() EventoCelda(frm.dgv_detalle, "CellDoubleClick", 0, 2)))
             Assert.Equal(New Object() {"FA-10379", "PE-5634", "FA-10712"}, Columna(frm, 0))
             Assert.All(Columna(frm, 3), Sub(m) Assert.Equal("DUPLICADO", m))
             Assert.Equal(4, puntos.Count)
@@ -50,7 +44,7 @@ Public Class MotivosCancelacionesTests
             Assert.Empty(Mensajes(Sub() frm.rb_Semanal.Checked = True))
             Dim fila = Columna(frm, 0).IndexOf("2026-S45")
             Assert.Equal({2, #11/2/2026#, #11/8/2026#}, {Columna(frm, 1)(fila), Columna(frm, 2)(fila), Columna(frm, 3)(fila)})
-            Assert.Empty(Mensajes(Sub() DobleClic(frm, fila)))
+            Assert.Empty(Mensajes(Sub() EventoCelda(frm.dgv_detalle, "CellDoubleClick", 0, fila)))
             Assert.Equal(New Object() {"PE-5634", "FA-10544"}, Columna(frm, 0))
 
             frm.dtp_Inicio.Value = #12/10/2026#

@@ -81,4 +81,18 @@ Public Module Pantallas
         fallo?.Throw()
     End Sub
 
+    ''' <summary>The values of the grid's column of that name, row by row.</summary>
+    Public Function Columna(grid As DataGridView, nombre As String) As List(Of Object)
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(nombre).Value).ToList()
+    End Function
+
+    Public Function Suma(grid As DataGridView, nombre As String) As Double
+        Return Columna(grid, nombre).Sum(Function(v) CDbl(v))
+    End Function
+
+    ''' <summary>Raises the grid's cell event (CellClick, CellDoubleClick, CellContentClick) on that cell, as the mouse does.</summary>
+    Public Sub EventoCelda(grid As DataGridView, evento As String, columna As Integer, fila As Integer)
+        GetType(DataGridView).GetMethod("On" & evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(columna, fila)})
+    End Sub
+
 End Module
