@@ -24,18 +24,26 @@ Public Module Datos
         Return dt
     End Function
 
+    ''' <summary>An empty table with the columns "Nombre[:int|decimal|float|date|bit]", typed as in the data files' header.</summary>
+    Public Function Resultado(ParamArray columnas() As String) As DataTable
+        Dim dt As New DataTable()
+        For Each campo In columnas
+            Dim partes = campo.Split(":"c)
+            dt.Columns.Add(partes(0), TipoDe(If(partes.Length > 1, partes(1), "")))
+        Next
+        Return dt
+    End Function
+
     ''' <summary>Header "Nombre[:int|decimal|float|date|bit]" per column, tab-separated, UTF-8; an empty cell is NULL.</summary>
     Private Function Cargar(nombre As String) As DataTable
         Dim ensamblado = GetType(Datos).Assembly
         Dim recurso = ensamblado.GetManifestResourceNames().FirstOrDefault(
             Function(n) n.EndsWith("." & nombre & ".tsv", StringComparison.OrdinalIgnoreCase))
         If recurso Is Nothing Then Throw New ArgumentException("No hay datos para la tabla " & nombre)
-        Dim dt As New DataTable(nombre)
+        Dim dt As DataTable
         Using lector As New StreamReader(ensamblado.GetManifestResourceStream(recurso), Encoding.UTF8)
-            For Each campo In lector.ReadLine().Split(ControlChars.Tab)
-                Dim partes = campo.Trim().Split(":"c)
-                dt.Columns.Add(partes(0), TipoDe(If(partes.Length > 1, partes(1), "")))
-            Next
+            dt = Resultado(lector.ReadLine().Split(ControlChars.Tab).Select(Function(c) c.Trim()).ToArray())
+            dt.TableName = nombre
             Dim linea = lector.ReadLine()
             Do While linea IsNot Nothing
                 If linea.Trim() <> "" Then

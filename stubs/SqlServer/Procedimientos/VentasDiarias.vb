@@ -34,15 +34,11 @@ Module VentasDiarias
         Integer.TryParse(p.Texto("Id_Cliente").Trim(), cliente)
         Dim moneda = p.Texto("Moneda").Trim()
         Dim desde = Fecha(p.Texto("FechaIni")), hasta = Fecha(p.Texto("FechaFin"))
-        Dim resultado As New DataTable()
-        For Each columna In {"Movimiento:S", "Movimiento_ReFact:S", "OC:S", "Sucursal:S", "Fecha_Fact:F", "Fecha_ReFact:F", "año:I", "mes:I", "dia:I",
-                             "año_mes:I", "Id_Vendedor:I", "Vendedor:S", "Id_Cliente:S", "Cliente:S", "Division:S", "Depto:S", "Familia:S",
-                             "Articulo:S", "Descripcion:S", "Unidad_Vta:S", "TipoDocto:S", "Folio:I", "Cantidad:D", "Capacidad_Op:D", "Litros:D",
-                             "Precio:D", "iva:D", "Importe_Con_Iva:D", "Importe_Sin_Iva:D", "Importe_Costo:D", "Importe_Costo_Canc:D",
-                             "Estatus:S", "Fecha_Cancelacion:F", "Observaciones:S", "TipoReparto:S"}
-            Dim partes = columna.Split(":"c)
-            resultado.Columns.Add(partes(0), If(partes(1) = "S", GetType(String), If(partes(1) = "F", GetType(DateTime), If(partes(1) = "I", GetType(Integer), GetType(Decimal)))))
-        Next
+        Dim resultado = Datos.Resultado("Movimiento", "Movimiento_ReFact", "OC", "Sucursal", "Fecha_Fact:date", "Fecha_ReFact:date", "año:int", "mes:int", "dia:int",
+                             "año_mes:int", "Id_Vendedor:int", "Vendedor", "Id_Cliente", "Cliente", "Division", "Depto", "Familia",
+                             "Articulo", "Descripcion", "Unidad_Vta", "TipoDocto", "Folio:int", "Cantidad:decimal", "Capacidad_Op:decimal", "Litros:decimal",
+                             "Precio:decimal", "iva:decimal", "Importe_Con_Iva:decimal", "Importe_Sin_Iva:decimal", "Importe_Costo:decimal", "Importe_Costo_Canc:decimal",
+                             "Estatus", "Fecha_Cancelacion:date", "Observaciones", "TipoReparto")
         Dim lineas = Datos.Tabla("FacturasDetalle").Rows.Cast(Of DataRow)()
         For Each f In lineas.Where(Function(l) Incluye(segmentos, l("Id_Segmento")) AndAlso Incluye(canales, l("Id_Canal")) AndAlso
                                                Incluye(sucursales, l("Id_Sucursal")) AndAlso (cliente = 0 OrElse CInt(l("Id_Cliente")) = cliente) AndAlso
@@ -75,19 +71,15 @@ Module VentasDiarias
     <Procedimiento("dbo.SP_ReporteCFDI_33_A")>
     Function ReporteCFDI33A(p As Parametros) As List(Of DataTable)
         Dim movimiento = p.Texto("Movimiento").Trim()
-        Dim resultado As New DataTable()
-        For Each columna In {"uuid", "fechatimbrado", "sellocfd", "sellosat", "nocertificado", "nocertificadosat", "cadenasat", "nombreempresa",
+        Dim resultado = Datos.Resultado("uuid", "fechatimbrado", "sellocfd", "sellosat", "nocertificado", "nocertificadosat", "cadenasat", "nombreempresa",
                              "detalle1", "telefonoempresa", "detalle2", "rfcempresa", "lugarexpedicion", "regimenfiscal", "usocfdi", "metodopago",
-                             "formapago", "noctapago", "moneda", "tcambio:D", "observaciones", "tipodocto", "seriefiscal", "folio:I", "fecha:F",
+                             "formapago", "noctapago", "moneda", "tcambio:decimal", "observaciones", "tipodocto", "seriefiscal", "folio:int", "fecha:date",
                              "movimiento", "id_cliente", "nombre", "rfc", "direccion", "entrecalles", "colonia", "ciudad", "edo", "pais", "cp",
-                             "tipocredito", "plazo:I", "fechavence:F", "concepto", "id_vendedor:I", "nombrevendedor", "emailvendedor",
-                             "c_claveprodserv", "c_claveunidad", "articulo", "descripcion", "unidadvta", "cantidad:D", "precioventa:D",
-                             "importeart:D", "ivaart:D", "impuesto", "impuestoart:D", "descuentoart:D", "subtotalart:D", "subtotal:D",
-                             "impuestos:D", "descuentos:D", "total:D", "renglones:I", "caso", "serviciotaller", "mecanico",
-                             "Cfdi_TipoRelacion", "CFDI_Relacionados", "c_Moneda", "cbb"}
-            Dim partes = (columna & ":S").Split(":"c)
-            resultado.Columns.Add(partes(0), If(partes(1) = "S", GetType(String), If(partes(1) = "F", GetType(DateTime), If(partes(1) = "I", GetType(Integer), GetType(Decimal)))))
-        Next
+                             "tipocredito", "plazo:int", "fechavence:date", "concepto", "id_vendedor:int", "nombrevendedor", "emailvendedor",
+                             "c_claveprodserv", "c_claveunidad", "articulo", "descripcion", "unidadvta", "cantidad:decimal", "precioventa:decimal",
+                             "importeart:decimal", "ivaart:decimal", "impuesto", "impuestoart:decimal", "descuentoart:decimal", "subtotalart:decimal", "subtotal:decimal",
+                             "impuestos:decimal", "descuentos:decimal", "total:decimal", "renglones:int", "caso", "serviciotaller", "mecanico",
+                             "Cfdi_TipoRelacion", "CFDI_Relacionados", "c_Moneda", "cbb")
         Dim lineas = Datos.Tabla("FacturasDetalle").Select("Movimiento = '" & movimiento.Replace("'", "''") & "'")
         Dim timbre = TimbreDe(movimiento)
         If lineas.Length = 0 OrElse timbre Is Nothing Then Return New List(Of DataTable) From {resultado}
