@@ -4,9 +4,9 @@
 Public Class cancelacionesMovtos
     Inherits consultaGeneralGastos
 
-    ''' <summary>Exports the grid as a formatted Excel table through clase_FormatosExcel.</summary>
+    ''' <summary>Exports the grid as a formatted Excel table, as Exporta_a_Excel does.</summary>
     Public Sub ExportarGridAExcelConFormaTabla(Grid As DataGridView)
-        Call New clase_FormatosExcel().ExportarGridAExcelConFormaTabla(Grid)
+        Exporta_a_Excel(Grid)
     End Sub
 
 End Class
