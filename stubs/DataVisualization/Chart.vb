@@ -35,6 +35,19 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Add(New DataPoint With {.AxisLabel = Convert.ToString(xValue), .YValues = yValue.Select(Function(y) Convert.ToDouble(y)).ToArray()})
             Return Count - 1
         End Function
+
+        ''' <summary>Raised when points are added or cleared, so that the chart holding the series redraws.</summary>
+        Friend Event Cambio()
+
+        Protected Overrides Sub InsertItem(index As Integer, item As DataPoint)
+            MyBase.InsertItem(index, item)
+            RaiseEvent Cambio()
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            RaiseEvent Cambio()
+        End Sub
     End Class
 
     Public Class DataPoint
@@ -50,6 +63,22 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property BorderColor As Color = Color.Empty
         Public Property ToolTip As String = ""
         Public ReadOnly Property Points As New DataPointCollection
+    End Class
+
+    ''' <summary>A chart's series; the chart redraws when the points of one of them change.</summary>
+    Public Class SeriesCollection
+        Inherits Collection(Of Series)
+
+        Private ReadOnly grafica As Chart
+
+        Friend Sub New(grafica As Chart)
+            Me.grafica = grafica
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As Series)
+            MyBase.InsertItem(index, item)
+            AddHandler item.Points.Cambio, AddressOf grafica.Invalidate
+        End Sub
     End Class
 
     Public Class ChartArea3DStyle
@@ -99,9 +128,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Public ReadOnly Property ChartAreas As New Collection(Of ChartArea)
         Public ReadOnly Property Legends As New Collection(Of Legend)
-        Public ReadOnly Property Series As New Collection(Of Series)
+        Public ReadOnly Property Series As SeriesCollection
 
         Public Sub New()
+            Series = New SeriesCollection(Me)
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
             BackColor = Color.White
         End Sub

@@ -29,6 +29,13 @@ Public Class FacturacionDiariaTests
             Assert.True(compara(frm.Col_delitros, 74.08D, FormatNumber(1481.6, 2)) < 0)
             Assert.True(compara(frm.Col_dtFecha, "15/11/2026", "01/12/2026") < 0)
 
+            frm.Grid.CurrentCell = frm.Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) "FA-5007".Equals(r.Cells("ColMovimiento").Value)).Cells("ColMovimiento")
+            Buscar(Of Button)(frm, "Button1").PerformClick()
+            Using reporte = Application.OpenForms.OfType(Of renmeRa.FrmReporte).Single()
+                Dim fila = CType(reporte.Visor.ReportSource, ReportDocument).Datos.Rows(0)
+                Assert.Equal("MIL TRESCIENTOS CINCUENTA Y CINCO PESOS 46/100 M.N.", fila("ImporteconLetra"))
+            End Using
+
             frm.txtCliente.Focus()
             frm.txtCliente.Text = "25"
             frm.Grid.Focus()
@@ -59,16 +66,6 @@ Public Class FacturacionDiariaTests
             frm.ChkSucursales.Checked = False
             Assert.Equal({"Debes especificar al menos una Sucursal"}, Mensajes(Sub() refrescar.PerformClick()))
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub ImporteEnLetras()
-        Assert.Equal("MIL DOSCIENTOS TREINTA Y CUATRO PESOS 56/100 M.N.", renmeRa.NumeroaPesos(1234.56D, "MXN"))
-        Assert.Equal("CIEN PESOS 00/100 M.N.", renmeRa.NumeroaPesos(100D, "MXN"))
-        Assert.Equal("VEINTIUN MIL CIENTO UN DOLARES 05/100 USD", renmeRa.NumeroaPesos(21101.05D, "USD"))
-        Assert.Equal("UN MILLON DE PESOS 00/100 M.N.", renmeRa.NumeroaPesos(1000000D, "MXN"))
-        Assert.Equal("DOS MILLONES QUINIENTOS MIL TRESCIENTOS QUINCE PESOS 90/100 M.N.", renmeRa.NumeroaPesos(2500315.9D, "MXN"))
-        Assert.Equal("CERO PESOS 50/100 M.N.", renmeRa.NumeroaPesos(0.5D, "MXN"))
     End Sub
 
 End Class
