@@ -40,16 +40,17 @@ Public Class FrmCapacitacionesAsesores
     End Sub
     ''' <summary>
     ''' Adds the years from 2023 to the current year and preselects the month before the current
-    ''' one. For example, in May Month gives 5, mesactual is 4, and index 3 selects "Abril".
+    ''' one. For example, in May Month gives 5, mesactual is 4, and index 3 selects "Abril"; in
+    ''' January it selects "Diciembre" of the previous year.
     ''' </summary>
     Private Sub CargarFechas()
         Dim anioactual = Year(Date.Now)
-        Dim mesactual = Month(Date.Now) - 1
+        Dim mesactual = Month(Date.Now.AddMonths(-1))
         For i = 2023 To anioactual
             cmb_Ejercicio_Obj.Items.Add(i.ToString)
         Next
         cmb_Perido_Obj.SelectedIndex = mesactual - 1
-        cmb_Ejercicio_Obj.Text = anioactual.ToString
+        cmb_Ejercicio_Obj.Text = Year(Date.Now.AddMonths(-1)).ToString
     End Sub
     Private Sub lbRegion_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbRegion.SelectedIndexChanged
         ' While aminlb is True, the checkbox handlers do nothing. Setting ChkRegiones here would

@@ -115,7 +115,7 @@ L0:
     End Sub
 
     Private Sub RellenaGrid()
-        Dim dr As SqlDataReader
+        Dim dr As SqlDataReader = Nothing
         Dim Row As DataRow
 
         On Error GoTo L0
@@ -196,6 +196,7 @@ L0:
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If dr IsNot Nothing Then dr.Close()
         MsgBox(Err.Description, , "Error ( RellenaGrid )")
     End Sub
 
@@ -252,7 +253,7 @@ L0:
         TotalUltimo = 0
         If Dr.HasRows = True Then
             While Dr.Read
-                TotalUltimo = (UltimoCosto * Dr("Existencia"))
+                TotalUltimo += (UltimoCosto * Dr("Existencia"))
             End While
             GeneraReporteExistencias = True
         End If

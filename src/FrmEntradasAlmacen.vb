@@ -97,7 +97,7 @@ L0:
 
         Dim Sucursal As String
         Dim dtRow As DataRow
-        Dim dr As SqlDataReader
+        Dim dr As SqlDataReader = Nothing
         Barra.Value = 0
         lblMsg.Text = "Procesando informacion"
 
@@ -162,6 +162,7 @@ L0:
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If dr IsNot Nothing Then dr.Close()
         MsgBox(Err.Description, , "Error ( RellenaGrid )")
     End Sub
 

@@ -55,7 +55,6 @@ Public Class FrmSolicitaRFC
         ' 8 fills cmb_MetPago before option 7 reads its value.
         CargarCombos(6)
         CargarCombos(5)
-        CargarCombos(6)
         CargarCombos(8)
         CargarCombos(7)
     End Sub

@@ -82,19 +82,18 @@ Public Class frmComisiones_KpiDash
     End Sub
     ''' <summary>
     ''' Defaults to the previous month: in March mes is 2, which selects index 1, "Febrero". In
-    ''' January the index is -1, which leaves no month selected while the year stays on the current
-    ''' one.
+    ''' January it selects "Diciembre" of the previous year.
     ''' </summary>
     Private Sub CargarFechas()
         Dim year As Integer = Date.Now.Year
-        Dim mes As Integer = Date.Now.Month - 1
+        Dim mes As Integer = Date.Now.AddMonths(-1).Month
 
         ' The year list runs from 2023 through the current year.
         For x = 2023 To year
             cmb_Ejercicio_Obj.Items.Add(x.ToString)
         Next
         cmb_Perido_Obj.SelectedIndex = mes - 1
-        cmb_Ejercicio_Obj.Text = year.ToString
+        cmb_Ejercicio_Obj.Text = Date.Now.AddMonths(-1).Year.ToString
 
     End Sub
 
@@ -136,7 +135,7 @@ Public Class frmComisiones_KpiDash
         Next
 
         dgGral.Columns("CtaPropia_VolumenVta").DefaultCellStyle.BackColor = System.Drawing.Color.Azure
-        dgGral.Columns("CtaCaptada_VolumenCob").DefaultCellStyle.BackColor = System.Drawing.Color.Azure
+        dgGral.Columns("CtaPropia_VolumenCob").DefaultCellStyle.BackColor = System.Drawing.Color.Azure
         dgGral.Columns("CtaPropia_ImporteVta").DefaultCellStyle.BackColor = System.Drawing.Color.Azure
         dgGral.Columns("CtaPropia_ImporteCob").DefaultCellStyle.BackColor = System.Drawing.Color.Azure
         dgGral.Columns("RetribucionCtaPropia").DefaultCellStyle.BackColor = System.Drawing.Color.Azure
@@ -147,8 +146,8 @@ Public Class frmComisiones_KpiDash
         dgGral.Columns("CtaCaptada_ImporteCob").DefaultCellStyle.BackColor = System.Drawing.Color.Honeydew
         dgGral.Columns("RetribucionCtaCaptada").DefaultCellStyle.BackColor = System.Drawing.Color.Honeydew
 
-        dgGral.Columns("CtaCaptada_VolumenVta").DefaultCellStyle.BackColor = System.Drawing.Color.AntiqueWhite
-        dgGral.Columns("CtaCaptada_VolumenCob").DefaultCellStyle.BackColor = System.Drawing.Color.AntiqueWhite
+        dgGral.Columns("CtaAsignada_VolumenVta").DefaultCellStyle.BackColor = System.Drawing.Color.AntiqueWhite
+        dgGral.Columns("CtaAsignada_VolumenCob").DefaultCellStyle.BackColor = System.Drawing.Color.AntiqueWhite
         dgGral.Columns("CtaAsignada_ImporteVta").DefaultCellStyle.BackColor = System.Drawing.Color.AntiqueWhite
         dgGral.Columns("CtaAsignada_ImporteCob").DefaultCellStyle.BackColor = System.Drawing.Color.AntiqueWhite
         dgGral.Columns("RetribucionCtaAsignada").DefaultCellStyle.BackColor = System.Drawing.Color.AntiqueWhite
@@ -192,6 +191,7 @@ Public Class frmComisiones_KpiDash
             End If
 L0:
             miBackWorker.CancelarModal()
+            If Err.Number <> 0 Then MsgBox(Err.Description, , "Error ( Exportar a Excel )")
         End If
 
     End Sub
@@ -362,159 +362,165 @@ L0:
         cmdRefrescar.Enabled = False
         miBackWorker.IniciarModal(2)
 
-        Dim dr As SqlClient.SqlDataReader = COM_SPR_Comisiones_VtasPorAgente_Gral_Kpis(dtVtsEmpleados, ejercicio, periodo)
-        Dim nRow As Integer = 0
+        Dim dr As SqlClient.SqlDataReader = Nothing
+        ' The reader, the loading window and the button are released even when the query or a
+        ' row fails.
+        Try
+            dr = COM_SPR_Comisiones_VtasPorAgente_Gral_Kpis(dtVtsEmpleados, ejercicio, periodo)
+            Dim nRow As Integer = 0
 
-        Dim totalCtaPropia As Decimal = 0
-        Dim totalCtaCaptada As Decimal = 0
-        Dim totalCtaAsiganda As Decimal = 0
-        Dim PromediosCompl As New List(Of Decimal)
+            Dim totalCtaPropia As Decimal = 0
+            Dim totalCtaCaptada As Decimal = 0
+            Dim totalCtaAsiganda As Decimal = 0
+            Dim PromediosCompl As New List(Of Decimal)
 
 
-        dgGral.Rows.Clear()
-        If dr.HasRows Then
-            While dr.Read
+            dgGral.Rows.Clear()
+            If dr.HasRows Then
+                While dr.Read
 
-                Dim PromediosCumCom As Decimal = 0
+                    Dim PromediosCumCom As Decimal = 0
 
-                Dim valAgenda As Decimal
-                Dim valCenso As Decimal
-                Dim valCtz As Decimal
-                Dim valCtrlInfo As Decimal
-                Dim valCobr As Decimal
-                Dim valPrc As Decimal
-                Dim valCaps As Decimal
-                Dim PromedioString As String
+                    Dim valAgenda As Decimal
+                    Dim valCenso As Decimal
+                    Dim valCtz As Decimal
+                    Dim valCtrlInfo As Decimal
+                    Dim valCobr As Decimal
+                    Dim valPrc As Decimal
+                    Dim valCaps As Decimal
+                    Dim PromedioString As String
 
-                Dim PorcentajeAgenda As String = dr("Porcentaje Calendario").ToString.Replace("%", "").Trim
-                Dim PorcentajeCtz As String = dr("Porcentaje Censos").ToString.Replace("%", "").Trim
-                Dim PorcentajeCenso As String = dr("Porcentaje Control info.").ToString.Replace("%", "").Trim
-                Dim PorcentajeCobranza As String = dr("Porcentaje LitrosCotizados").ToString.Replace("%", "").Trim
-                Dim PorcentajePrecio As String = dr("Porcentaje Precios").ToString.Replace("%", "").Trim
-                Dim PorcentajeCtrlInf As String = dr("Porcentaje Dias Pago").ToString.Replace("%", "").Trim
-                Dim PorcentajeCapacitaciones As String = dr("Porcentaje Capacitaciones").ToString.Replace("%", "").Trim
+                    Dim PorcentajeAgenda As String = dr("Porcentaje Calendario").ToString.Replace("%", "").Trim
+                    Dim PorcentajeCtz As String = dr("Porcentaje Censos").ToString.Replace("%", "").Trim
+                    Dim PorcentajeCenso As String = dr("Porcentaje Control info.").ToString.Replace("%", "").Trim
+                    Dim PorcentajeCobranza As String = dr("Porcentaje LitrosCotizados").ToString.Replace("%", "").Trim
+                    Dim PorcentajePrecio As String = dr("Porcentaje Precios").ToString.Replace("%", "").Trim
+                    Dim PorcentajeCtrlInf As String = dr("Porcentaje Dias Pago").ToString.Replace("%", "").Trim
+                    Dim PorcentajeCapacitaciones As String = dr("Porcentaje Capacitaciones").ToString.Replace("%", "").Trim
 
-                ' Each parsed value only feeds the sum; a percentage that is missing or not
-                ' numeric adds 0 instead of failing.
-                If Double.TryParse(PorcentajeCenso, valCtrlInfo) Then
-                    PromediosCumCom += valCtrlInfo
-                Else
-                    valCtrlInfo = 0
-                End If
+                    ' Each parsed value only feeds the sum; a percentage that is missing or not
+                    ' numeric adds 0 instead of failing.
+                    If Double.TryParse(PorcentajeCenso, valCtrlInfo) Then
+                        PromediosCumCom += valCtrlInfo
+                    Else
+                        valCtrlInfo = 0
+                    End If
 
-                If Double.TryParse(PorcentajeCtrlInf, valCobr) Then
-                    PromediosCumCom += valCobr
-                Else
-                    valCobr = 0
-                End If
+                    If Double.TryParse(PorcentajeCtrlInf, valCobr) Then
+                        PromediosCumCom += valCobr
+                    Else
+                        valCobr = 0
+                    End If
 
-                If Double.TryParse(PorcentajeAgenda, valAgenda) Then
-                    PromediosCumCom += valAgenda
-                Else
-                    valAgenda = 0
-                End If
+                    If Double.TryParse(PorcentajeAgenda, valAgenda) Then
+                        PromediosCumCom += valAgenda
+                    Else
+                        valAgenda = 0
+                    End If
 
-                If Double.TryParse(PorcentajeCtz, valCenso) Then
-                    PromediosCumCom += valCenso
-                Else
-                    valCenso = 0
-                End If
+                    If Double.TryParse(PorcentajeCtz, valCenso) Then
+                        PromediosCumCom += valCenso
+                    Else
+                        valCenso = 0
+                    End If
 
-                If Double.TryParse(PorcentajeCobranza, valCtz) Then
-                    PromediosCumCom += valCtz
-                Else
-                    valCtz = 0
-                End If
+                    If Double.TryParse(PorcentajeCobranza, valCtz) Then
+                        PromediosCumCom += valCtz
+                    Else
+                        valCtz = 0
+                    End If
 
-                If Double.TryParse(PorcentajePrecio, valPrc) Then
-                    PromediosCumCom += valPrc
-                Else
-                    valPrc = 0
-                End If
+                    If Double.TryParse(PorcentajePrecio, valPrc) Then
+                        PromediosCumCom += valPrc
+                    Else
+                        valPrc = 0
+                    End If
 
-                If Double.TryParse(PorcentajeCapacitaciones, valCaps) Then
-                    PromediosCumCom += valCaps
-                Else
-                    valCaps = 0
-                End If
+                    If Double.TryParse(PorcentajeCapacitaciones, valCaps) Then
+                        PromediosCumCom += valCaps
+                    Else
+                        valCaps = 0
+                    End If
 
-                ' CInt rounds half to even before "N0", so a sum of 72.5 shows as "72%" and 73.5
-                ' as "74%"; the tier below still uses the unrounded sum.
-                PromedioString = CInt(PromediosCumCom).ToString("N0") + "%"
+                    ' CInt rounds half to even before "N0", so a sum of 72.5 shows as "72%" and 73.5
+                    ' as "74%"; the tier below still uses the unrounded sum.
+                    PromedioString = CInt(PromediosCumCom).ToString("N0") + "%"
 
-                Dim factor As Double = 1.0  '' maximo 2
-                Dim promedio As Decimal = PromediosCumCom
-                ' The tiers test the sum of the seven percentages, not their mean, and the first
-                ' matching Case wins, so they must stay in descending order. Example: seven
-                ' measures at 12 each give 84, which lands in the >= 80 tier, factor 1.7.
-                Select Case promedio
-                    Case >= 100
-                        factor = 2.0
-                    Case >= 90 : factor = 1.85
-                    Case >= 80 : factor = 1.7
-                    Case >= 70 : factor = 1.6
-                    Case >= 60 : factor = 1.5
-                    Case >= 50 : factor = 1.4
-                    Case >= 40 : factor = 1.3
-                    Case >= 30 : factor = 1.2
-                    Case >= 20 : factor = 1.1
-                    Case >= 10 : factor = 1.05
-                    Case Else : factor = 1.0
-                End Select
-                Dim ComisionBoost As Double = 0
+                    Dim factor As Double = 1.0  '' maximo 2
+                    Dim promedio As Decimal = PromediosCumCom
+                    ' The tiers test the sum of the seven percentages, not their mean, and the first
+                    ' matching Case wins, so they must stay in descending order. Example: seven
+                    ' measures at 12 each give 84, which lands in the >= 80 tier, factor 1.7.
+                    Select Case promedio
+                        Case >= 100
+                            factor = 2.0
+                        Case >= 90 : factor = 1.85
+                        Case >= 80 : factor = 1.7
+                        Case >= 70 : factor = 1.6
+                        Case >= 60 : factor = 1.5
+                        Case >= 50 : factor = 1.4
+                        Case >= 40 : factor = 1.3
+                        Case >= 30 : factor = 1.2
+                        Case >= 20 : factor = 1.1
+                        Case >= 10 : factor = 1.05
+                        Case Else : factor = 1.0
+                    End Select
+                    Dim ComisionBoost As Double = 0
 
-                ' A DBNull ComisionTotal becomes an empty string here, which Double.Parse rejects
-                ' with an exception. Example: factor 1.7 on a commission of 1000 gives 1700.
-                ComisionBoost = factor * Double.Parse(dr("ComisionTotal").ToString)
-                Dim Retribucion As Double = 0
-                ' Total pay is the boosted commission plus the fixed salary, e.g. 1700 + 8000 =
-                ' 9700.
-                Retribucion = ComisionBoost + Double.Parse(dr("SueldoReal").ToString)
+                    ' A DBNull ComisionTotal becomes an empty string here, which Double.Parse rejects
+                    ' with an exception. Example: factor 1.7 on a commission of 1000 gives 1700.
+                    ComisionBoost = factor * Double.Parse(dr("ComisionTotal").ToString)
+                    Dim Retribucion As Double = 0
+                    ' Total pay is the boosted commission plus the fixed salary, e.g. 1700 + 8000 =
+                    ' 9700.
+                    Retribucion = ComisionBoost + Double.Parse(dr("SueldoReal").ToString)
 
-                ' Arguments are positional and must follow the 32 columns declared for dgGral,
-                ' from Id_Empleado through RetribucionTotal. The percentage columns get the raw
-                ' reader text, not the parsed values.
-                dgGral.Rows.Add(dr("Id_Empleado"), Trim(dr("Nombre")), Trim(dr("Clasificacion")), CDbl(dr("Horas Objetivo")), CDbl(dr("Horas Mensuales")), dr("Porcentaje Calendario").ToString, CDbl(dr("Censos Objetivo")), CDbl(dr("Censos Mensuales")), dr("Porcentaje Censos").ToString,
-                                CDbl(dr("Cumplimiento Informacion Objetivo")), CDbl(dr("Cumplimiento Informacion Real")), dr("Porcentaje Control info.").ToString, CDbl(dr("LitrosCotizados Objetivo")), CDbl(dr("LitrosCotizados Mensuales")), dr("Porcentaje LitrosCotizados").ToString, CDbl(dr("Dias Objetivo")), CDbl(dr("Dias Pago Promedio")),
-                                dr("Porcentaje Dias Pago").ToString, CDbl(dr("Precios Objetivo")), CDbl(dr("Precios Mensuales")), dr("Porcentaje Precios").ToString, CDbl(dr("Cumplimiento Capacitacion Objetivo")), CDbl(dr("Cumplimiento Capacitacion Real")), dr("Porcentaje Capacitaciones").ToString, CDbl(dr("VolumenLtsCobTotal")).ToString("N2"), CDbl(dr("ImporteCobTotal")).ToString("N2"), PromedioString, factor, CDbl(dr("ComisionTotal")).ToString("N2"), ComisionBoost.ToString("N2"), CDbl(dr("SueldoReal")).ToString("N2"), Retribucion.ToString("N2"))
+                    ' Arguments are positional and must follow the 32 columns declared for dgGral,
+                    ' from Id_Empleado through RetribucionTotal. The percentage columns get the raw
+                    ' reader text, not the parsed values.
+                    dgGral.Rows.Add(dr("Id_Empleado"), Trim(dr("Nombre")), Trim(dr("Clasificacion")), CDbl(dr("Horas Objetivo")), CDbl(dr("Horas Mensuales")), dr("Porcentaje Calendario").ToString, CDbl(dr("Censos Objetivo")), CDbl(dr("Censos Mensuales")), dr("Porcentaje Censos").ToString,
+                                    CDbl(dr("Cumplimiento Informacion Objetivo")), CDbl(dr("Cumplimiento Informacion Real")), dr("Porcentaje Control info.").ToString, CDbl(dr("LitrosCotizados Objetivo")), CDbl(dr("LitrosCotizados Mensuales")), dr("Porcentaje LitrosCotizados").ToString, CDbl(dr("Dias Objetivo")), CDbl(dr("Dias Pago Promedio")),
+                                    dr("Porcentaje Dias Pago").ToString, CDbl(dr("Precios Objetivo")), CDbl(dr("Precios Mensuales")), dr("Porcentaje Precios").ToString, CDbl(dr("Cumplimiento Capacitacion Objetivo")), CDbl(dr("Cumplimiento Capacitacion Real")), dr("Porcentaje Capacitaciones").ToString, CDbl(dr("VolumenLtsCobTotal")).ToString("N2"), CDbl(dr("ImporteCobTotal")).ToString("N2"), PromedioString, factor, CDbl(dr("ComisionTotal")).ToString("N2"), ComisionBoost.ToString("N2"), CDbl(dr("SueldoReal")).ToString("N2"), Retribucion.ToString("N2"))
 
-                ' totalCtaPropia accumulates boosted commission, totalCtaCaptada total pay and
-                ' totalCtaAsiganda fixed salary, matching the summary boxes they fill below.
-                totalCtaPropia += ComisionBoost
-                totalCtaCaptada += Retribucion
-                PromediosCompl.Add(PromediosCumCom)
-                totalCtaAsiganda += CDbl(dr("SueldoReal"))
-                nRow += 1
-            End While
-            ' This must run before the CalcularTotalesTabla calls, because those totals are read
-            ' from the hidden DatagridData that it fills from a second query.
-            CargarDatos_ventas()
-            txtVolumenTotal.Text = CalcularTotalesTabla("VolumenLtsCobTotal").ToString("N2")
-            txtImporteTotal.Text = CalcularTotalesTabla("ImporteCobTotal").ToString("N2")
+                    ' totalCtaPropia accumulates boosted commission, totalCtaCaptada total pay and
+                    ' totalCtaAsiganda fixed salary, matching the summary boxes they fill below.
+                    totalCtaPropia += ComisionBoost
+                    totalCtaCaptada += Retribucion
+                    PromediosCompl.Add(PromediosCumCom)
+                    totalCtaAsiganda += CDbl(dr("SueldoReal"))
+                    nRow += 1
+                End While
+                ' This must run before the CalcularTotalesTabla calls, because those totals are read
+                ' from the hidden DatagridData that it fills from a second query.
+                CargarDatos_ventas()
+                txtVolumenTotal.Text = CalcularTotalesTabla("VolumenLtsCobTotal").ToString("N2")
+                txtImporteTotal.Text = CalcularTotalesTabla("ImporteCobTotal").ToString("N2")
 
-            txtVolumenCtaPropia.Text = CalcularTotalesTabla("ComisionTotal").ToString("N2")
-            txtVolumenCtaCaptada.Text = totalCtaPropia.ToString("N2")
-            txtVolumenCtaAsignada.Text = totalCtaAsiganda.ToString("N2")
-            RetTotal.Text = totalCtaCaptada.ToString("N2")
+                txtVolumenCtaPropia.Text = CalcularTotalesTabla("ComisionTotal").ToString("N2")
+                txtVolumenCtaCaptada.Text = totalCtaPropia.ToString("N2")
+                txtVolumenCtaAsignada.Text = totalCtaAsiganda.ToString("N2")
+                RetTotal.Text = totalCtaCaptada.ToString("N2")
 
-            ' This is reached only when at least one row was read, so Average never sees an empty
-            ' list.
-            PromCumpli.Text = PromediosCompl.Average.ToString("N2") + "%"
+                ' This is reached only when at least one row was read, so Average never sees an empty
+                ' list.
+                PromCumpli.Text = PromediosCompl.Average.ToString("N2") + "%"
 
-        Else
-            txtVolumenTotal.Text = "0.00"
-            txtImporteTotal.Text = "0.00"
-            txtVolumenCtaPropia.Text = "0.00"
-            txtVolumenCtaCaptada.Text = "0.00"
-            txtVolumenCtaAsignada.Text = "0.00"
-            RetTotal.Text = "0.00"
-            PromCumpli.Text = "0.00"
+            Else
+                txtVolumenTotal.Text = "0.00"
+                txtImporteTotal.Text = "0.00"
+                txtVolumenCtaPropia.Text = "0.00"
+                txtVolumenCtaCaptada.Text = "0.00"
+                txtVolumenCtaAsignada.Text = "0.00"
+                RetTotal.Text = "0.00"
+                PromCumpli.Text = "0.00"
 
-        End If
-        Me.Text = My.Application.Info.ProductName & " (" & nRow & ") Registros Encontrados "
-
-        miBackWorker.CancelarModal()
-        cmdRefrescar.Enabled = True
+            End If
+            Me.Text = My.Application.Info.ProductName & " (" & nRow & ") Registros Encontrados "
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            miBackWorker.CancelarModal()
+            cmdRefrescar.Enabled = True
+        End Try
     End Sub
     ''' <summary>
     ''' Sums one column of the hidden DatagridData, skipping empty or non-numeric cells. A missing
@@ -575,6 +581,7 @@ L0:
             DatagridData.Rows.Clear()
 
         End If
+        dr.Close()
         cpbGral.Value = CInt(totalEficienciaGral)
         Me.Text = My.Application.Info.ProductName & " (" & nRow & ") Registros Encontrados "
 

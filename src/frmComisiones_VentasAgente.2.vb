@@ -75,10 +75,9 @@ Partial Public Class frmComisiones_VentasAgente
     Private Sub CargarFechas()
         Dim Anio, Mes, AnioInicial As Integer
         Anio = Year(Date.Now)
-        ' Mes is the current month minus one, and the index below subtracts one more. In March the
-        ' index is 1; in January it is -1, which leaves no period selected. The year stays the
-        ' current one either way.
-        Mes = Month(Date.Now) - 1
+        ' Mes is the previous month, and the index below subtracts one more. In March the index is
+        ' 1; in January it is 11, December of the previous year.
+        Mes = Month(Date.Now.AddMonths(-1))
         AnioInicial = 2023
         ' Years run from 2023 through the current year inclusive, so the year set below is always
         ' in the list.
@@ -88,7 +87,7 @@ Partial Public Class frmComisiones_VentasAgente
         Loop
 
         cmb_Perido_Obj.SelectedIndex = (Mes - 1)
-        cmb_Ejercicio_Obj.Text = Anio.ToString
+        cmb_Ejercicio_Obj.Text = Year(Date.Now.AddMonths(-1)).ToString
     End Sub
     Private Sub ConfigurarEncabezadoAgrupado()
         ' The grouped header assumes a fixed layout in dgGral: columns 0-1 are name and position,
@@ -290,7 +289,8 @@ Partial Public Class frmComisiones_VentasAgente
         If Me.dgGral.Rows.Count > 0 Then
 
             If MsgBox("Deseas exportar la informacion mostrada en el Grid a Microsoft Excel", vbQuestion + vbYesNo, "Exportar a Excel") = vbYes Then
-                ' If the export fails, the handler below still closes the loading modal.
+                ' If the export fails, the handler below still closes the loading modal and shows
+                ' the error.
                 On Error GoTo ErroCarga
                 miBackWorker.IniciarModal(2)
                 Exporta_a_Excel(Me.dgGral)
@@ -300,6 +300,7 @@ Partial Public Class frmComisiones_VentasAgente
             Exit Sub
 ErroCarga:
             miBackWorker.CancelarModal()
+            MsgBox(Err.Description, , "Error ( Exportar a Excel )")
 
         End If
     End Sub

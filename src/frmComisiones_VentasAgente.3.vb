@@ -68,124 +68,133 @@ Partial Public Class frmComisiones_VentasAgente
         miBackWorker.IniciarModal(2)
 
 
-        Dim miDR As SqlDataReader
-        miDR = COM_SPR_Comisiones_VtasPorAgente_Gral(dtVtsEmpleados, Ejerc_Sel, Mes_Sel)
+        Dim miDR As SqlDataReader = Nothing
+        ' The reader, the loading window and the button are released even when the query or a
+        ' row fails.
+        Try
+            miDR = COM_SPR_Comisiones_VtasPorAgente_Gral(dtVtsEmpleados, Ejerc_Sel, Mes_Sel)
 
 
-        'LIMPIAMOS GRID
-        dgGral.Rows.Clear()
-        ' With no rows, the grid stays empty and every sum stays 0, so the text boxes show zeros.
-        If miDR.HasRows = True Then
+            'LIMPIAMOS GRID
+            dgGral.Rows.Clear()
+            ' With no rows, the grid stays empty and every sum stays 0, so the text boxes show zeros.
+            If miDR.HasRows = True Then
 
-            While miDR.Read()
+                While miDR.Read()
 
-                'CARGAMOS EL DGGRAL 
-                dgGral.Rows.Add(miDR.Item("Id_Empleado"),
-                    Trim(miDR.Item("Nombre")),
-                    Trim(miDR.Item("Clasificacion")),
-                    CDbl(miDR.Item("ImporteVtaTotal")),
-                    CDbl(miDR.Item("VolumenLtsVtaTotal")),
-                    CDbl(miDR.Item("ImporteCobTotal")),
-                    CDbl(miDR.Item("VolumenLtsCobTotal")),
-                    CDbl(miDR.Item("ImporteVtaCtaPropia")),
-                    CDbl(miDR.Item("VolumenLtsVtaCtaPropia")),
-                    CDbl(miDR.Item("ImporteCobCtaPropia")),
-                    CDbl(miDR.Item("VolumenLtsCobCtaPropia")),
-                    CDbl(miDR.Item("ImporteVtaCtaCaptada")),
-                    CDbl(miDR.Item("VolumenLtsVtaCtaCaptada")),
-                    CDbl(miDR.Item("ImporteCobCtaCaptada")),
-                    CDbl(miDR.Item("VolumenLtsCobCtaCaptada")),
-                    CDbl(miDR.Item("ImporteVtaCtaAsignada")),
-                    CDbl(miDR.Item("VolumenLtsVtaCtaAsignada")),
-                    CDbl(miDR.Item("ImporteCobCtaAsignada")),
-                    CDbl(miDR.Item("VolumenLtsCobCtaAsignada")),
-                    CDbl(miDR.Item("ComisionTotal")),
-                    CDbl(miDR.Item("ComisionCtaPropia")),
-                    CDbl(miDR.Item("ComisionCtaCaptada")),
-                    CDbl(miDR.Item("ComisionCtaAsignada")))
-
-
-                ' The sums take the raw reader values through implicit conversion to Double,
-                ' separately from the CDbl values placed in the grid.
-                Suma_VtaVolumenTotal += miDR.Item("VolumenLtsVtaTotal")
-                Suma_VtaImporteTotal += miDR.Item("ImporteVtaTotal")
-
-                Suma_CobVolumenTotal += miDR.Item("VolumenLtsCobTotal")
-                Suma_CobImporteTotal += miDR.Item("ImporteCobTotal")
-
-                Suma_ComisionTotal += miDR.Item("ComisionTotal")
-
-                Suma_VtaVolumenCP += miDR.Item("VolumenLtsVtaCtaPropia")
-                Suma_VtaImporteCP += miDR.Item("ImporteVtaCtaPropia")
-                Suma_CobVolumenCP += miDR.Item("VolumenLtsCobCtaPropia")
-                Suma_CobImporteCP += miDR.Item("ImporteCobCtaPropia")
-                Suma_ComisionCP += miDR.Item("ComisionCtaPropia")
-
-                Suma_VtaVolumenCC += miDR.Item("VolumenLtsVtaCtaCaptada")
-                Suma_VtaImporteCC += miDR.Item("ImporteVtaCtaCaptada")
-                Suma_CobVolumenCC += miDR.Item("VolumenLtsCobCtaCaptada")
-                Suma_CobImporteCC += miDR.Item("ImporteCobCtaCaptada")
-                Suma_ComisionCC += miDR.Item("ComisionCtaCaptada")
-
-                Suma_VtaVolumenCA += miDR.Item("VolumenLtsVtaCtaAsignada")
-                Suma_VtaImporteCA += miDR.Item("ImporteVtaCtaAsignada")
-                Suma_CobVolumenCA += miDR.Item("VolumenLtsCobCtaAsignada")
-                Suma_CobImporteCA += miDR.Item("ImporteCobCtaAsignada")
-                Suma_ComisionCA += miDR.Item("ComisionCtaAsignada")
+                    'CARGAMOS EL DGGRAL 
+                    dgGral.Rows.Add(miDR.Item("Id_Empleado"),
+                        Trim(miDR.Item("Nombre")),
+                        Trim(miDR.Item("Clasificacion")),
+                        CDbl(miDR.Item("ImporteVtaTotal")),
+                        CDbl(miDR.Item("VolumenLtsVtaTotal")),
+                        CDbl(miDR.Item("ImporteCobTotal")),
+                        CDbl(miDR.Item("VolumenLtsCobTotal")),
+                        CDbl(miDR.Item("ImporteVtaCtaPropia")),
+                        CDbl(miDR.Item("VolumenLtsVtaCtaPropia")),
+                        CDbl(miDR.Item("ImporteCobCtaPropia")),
+                        CDbl(miDR.Item("VolumenLtsCobCtaPropia")),
+                        CDbl(miDR.Item("ImporteVtaCtaCaptada")),
+                        CDbl(miDR.Item("VolumenLtsVtaCtaCaptada")),
+                        CDbl(miDR.Item("ImporteCobCtaCaptada")),
+                        CDbl(miDR.Item("VolumenLtsCobCtaCaptada")),
+                        CDbl(miDR.Item("ImporteVtaCtaAsignada")),
+                        CDbl(miDR.Item("VolumenLtsVtaCtaAsignada")),
+                        CDbl(miDR.Item("ImporteCobCtaAsignada")),
+                        CDbl(miDR.Item("VolumenLtsCobCtaAsignada")),
+                        CDbl(miDR.Item("ComisionTotal")),
+                        CDbl(miDR.Item("ComisionCtaPropia")),
+                        CDbl(miDR.Item("ComisionCtaCaptada")),
+                        CDbl(miDR.Item("ComisionCtaAsignada")))
 
 
-                RegNum += 1
+                    ' The sums take the raw reader values through implicit conversion to Double,
+                    ' separately from the CDbl values placed in the grid.
+                    Suma_VtaVolumenTotal += miDR.Item("VolumenLtsVtaTotal")
+                    Suma_VtaImporteTotal += miDR.Item("ImporteVtaTotal")
 
-            End While
+                    Suma_CobVolumenTotal += miDR.Item("VolumenLtsCobTotal")
+                    Suma_CobImporteTotal += miDR.Item("ImporteCobTotal")
+
+                    Suma_ComisionTotal += miDR.Item("ComisionTotal")
+
+                    Suma_VtaVolumenCP += miDR.Item("VolumenLtsVtaCtaPropia")
+                    Suma_VtaImporteCP += miDR.Item("ImporteVtaCtaPropia")
+                    Suma_CobVolumenCP += miDR.Item("VolumenLtsCobCtaPropia")
+                    Suma_CobImporteCP += miDR.Item("ImporteCobCtaPropia")
+                    Suma_ComisionCP += miDR.Item("ComisionCtaPropia")
+
+                    Suma_VtaVolumenCC += miDR.Item("VolumenLtsVtaCtaCaptada")
+                    Suma_VtaImporteCC += miDR.Item("ImporteVtaCtaCaptada")
+                    Suma_CobVolumenCC += miDR.Item("VolumenLtsCobCtaCaptada")
+                    Suma_CobImporteCC += miDR.Item("ImporteCobCtaCaptada")
+                    Suma_ComisionCC += miDR.Item("ComisionCtaCaptada")
+
+                    Suma_VtaVolumenCA += miDR.Item("VolumenLtsVtaCtaAsignada")
+                    Suma_VtaImporteCA += miDR.Item("ImporteVtaCtaAsignada")
+                    Suma_CobVolumenCA += miDR.Item("VolumenLtsCobCtaAsignada")
+                    Suma_CobImporteCA += miDR.Item("ImporteCobCtaAsignada")
+                    Suma_ComisionCA += miDR.Item("ComisionCtaAsignada")
 
 
-        End If
+                    RegNum += 1
 
-        txtVolumenTotal.Text = Format(Suma_VtaVolumenTotal, "N2")
-        txtImporteTotal.Text = FormatCurrency(Suma_VtaImporteTotal, 2)
+                End While
 
-        txtVolumenCobTotal.Text = Format(Suma_CobVolumenTotal, "N2")
-        txtTotalCobrado.Text = FormatCurrency(Suma_CobImporteTotal, 2)
 
-        txtRetribucionTotal.Text = FormatCurrency(Suma_ComisionTotal, 2)
+            End If
 
-        txtVolumenVtaCtaPropia.Text = Format(Suma_VtaVolumenCP, "N2")
-        txtImporteCtaPropia.Text = FormatCurrency(Suma_VtaImporteCP, 2)
-        txtVolumenCobCtaPropia.Text = Format(Suma_CobVolumenCP, "N2")
-        txtCobradoCtaPropia.Text = FormatCurrency(Suma_CobImporteCP, 2)
-        txtRetribucionCtaPropia.Text = FormatCurrency(Suma_ComisionCP, 2)
+            txtVolumenTotal.Text = Format(Suma_VtaVolumenTotal, "N2")
+            txtImporteTotal.Text = FormatCurrency(Suma_VtaImporteTotal, 2)
 
-        txtVolumenVtaCtaCaptada.Text = Format(Suma_VtaVolumenCC, "N2")
-        txtImporteCtaCaptada.Text = FormatCurrency(Suma_VtaImporteCC, 2)
-        txtVolumenCobCtaCaptada.Text = Format(Suma_CobVolumenCC, "N2")
-        txtCobradoCtaCaptada.Text = FormatCurrency(Suma_CobImporteCC, 2)
-        txtRetribucionCtaCaptada.Text = FormatCurrency(Suma_ComisionCC, 2)
+            txtVolumenCobTotal.Text = Format(Suma_CobVolumenTotal, "N2")
+            txtTotalCobrado.Text = FormatCurrency(Suma_CobImporteTotal, 2)
 
-        txtVolumenVtaCtaAsignada.Text = Format(Suma_VtaVolumenCA, "N2")
-        txtImporteCtaAsignada.Text = FormatCurrency(Suma_VtaImporteCA, 2)
-        txtVolumenCobCtaAsignada.Text = Format(Suma_CobVolumenCA, "N2")
-        txtCobradoCtaAsignada.Text = FormatCurrency(Suma_CobImporteCA, 2)
-        txtRetribucionCtaAsignada.Text = FormatCurrency(Suma_ComisionCA, 2)
+            txtRetribucionTotal.Text = FormatCurrency(Suma_ComisionTotal, 2)
 
-        ' This guard prevents a division by zero. When the total commission is zero or less, the
-        ' three percentage labels keep whatever text they showed before.
-        If Suma_ComisionTotal > 0 Then
-            ' Convert.ToInt16 rounds to the nearest integer, with halves going to the even number.
-            ' For example, 250 of 1000 shows "25 %" and 12.5 shows "12 %". Three shares of 33.33
-            ' each show 33, 33 and 33, so the labels need not add up to 100.
-            PorcComCP.Text = Convert.ToInt16((Suma_ComisionCP / Suma_ComisionTotal) * 100).ToString & " %"
-            PorcComCC.Text = Convert.ToInt16((Suma_ComisionCC / Suma_ComisionTotal) * 100).ToString & " %"
+            txtVolumenVtaCtaPropia.Text = Format(Suma_VtaVolumenCP, "N2")
+            txtImporteCtaPropia.Text = FormatCurrency(Suma_VtaImporteCP, 2)
+            txtVolumenCobCtaPropia.Text = Format(Suma_CobVolumenCP, "N2")
+            txtCobradoCtaPropia.Text = FormatCurrency(Suma_CobImporteCP, 2)
+            txtRetribucionCtaPropia.Text = FormatCurrency(Suma_ComisionCP, 2)
 
-            PorcComCA.Text = Convert.ToInt16((Suma_ComisionCA / Suma_ComisionTotal) * 100).ToString & " %"
-        End If
+            txtVolumenVtaCtaCaptada.Text = Format(Suma_VtaVolumenCC, "N2")
+            txtImporteCtaCaptada.Text = FormatCurrency(Suma_VtaImporteCC, 2)
+            txtVolumenCobCtaCaptada.Text = Format(Suma_CobVolumenCC, "N2")
+            txtCobradoCtaCaptada.Text = FormatCurrency(Suma_CobImporteCC, 2)
+            txtRetribucionCtaCaptada.Text = FormatCurrency(Suma_ComisionCC, 2)
 
-        cpbGral.Value = Convert.ToInt32(totalEficienciaGral)
+            txtVolumenVtaCtaAsignada.Text = Format(Suma_VtaVolumenCA, "N2")
+            txtImporteCtaAsignada.Text = FormatCurrency(Suma_VtaImporteCA, 2)
+            txtVolumenCobCtaAsignada.Text = Format(Suma_CobVolumenCA, "N2")
+            txtCobradoCtaAsignada.Text = FormatCurrency(Suma_CobImporteCA, 2)
+            txtRetribucionCtaAsignada.Text = FormatCurrency(Suma_ComisionCA, 2)
 
-        ' RegNum counts the rows read, so the caption shows how many agents were loaded.
-        Me.Text = My.Application.Info.ProductName & " (" & RegNum & ")" & " Registros Encontrados "
+            ' This guard prevents a division by zero. When the total commission is zero or less, the
+            ' three percentage labels show 0 %.
+            If Suma_ComisionTotal > 0 Then
+                ' Convert.ToInt16 rounds to the nearest integer, with halves going to the even number.
+                ' For example, 250 of 1000 shows "25 %" and 12.5 shows "12 %". Three shares of 33.33
+                ' each show 33, 33 and 33, so the labels need not add up to 100.
+                PorcComCP.Text = Convert.ToInt16((Suma_ComisionCP / Suma_ComisionTotal) * 100).ToString & " %"
+                PorcComCC.Text = Convert.ToInt16((Suma_ComisionCC / Suma_ComisionTotal) * 100).ToString & " %"
 
-        miBackWorker.CancelarModal()
-        cmdRefrescar.Enabled = True
+                PorcComCA.Text = Convert.ToInt16((Suma_ComisionCA / Suma_ComisionTotal) * 100).ToString & " %"
+            Else
+                PorcComCP.Text = "0 %"
+                PorcComCC.Text = "0 %"
+                PorcComCA.Text = "0 %"
+            End If
+
+            cpbGral.Value = Convert.ToInt32(totalEficienciaGral)
+
+            ' RegNum counts the rows read, so the caption shows how many agents were loaded.
+            Me.Text = My.Application.Info.ProductName & " (" & RegNum & ")" & " Registros Encontrados "
+        Finally
+            If miDR IsNot Nothing Then miDR.Close()
+            miBackWorker.CancelarModal()
+            cmdRefrescar.Enabled = True
+        End Try
 
     End Sub
 
@@ -246,41 +255,43 @@ Partial Public Class frmComisiones_VentasAgente
         miBackWorker.IniciarModal(2)
 
 
-        Dim miDR As SqlDataReader
-        miDR = COM_SPR_Comisiones_VtasPorAgente_Det(Id_Empleado, lblEjercicio.Text, lblMes.Text)
+        Dim miDR As SqlDataReader = Nothing
+        Try
+            miDR = COM_SPR_Comisiones_VtasPorAgente_Det(Id_Empleado, lblEjercicio.Text, lblMes.Text)
 
 
-        'LIMPIAMOS GRID
-        dgDetalle.Rows.Clear()
-        If miDR.HasRows = True Then
+            'LIMPIAMOS GRID
+            dgDetalle.Rows.Clear()
+            If miDR.HasRows = True Then
 
-            While miDR.Read()
-
-
-                'CARGAMOS EL DGDETALLE 
-                dgDetalle.Rows.Add(miDR.Item("Id_Empresa"),
-                                   Trim(miDR.Item("Sucursal")),
-                                   Pub_Muestra_Fecha(miDR.Item("FechaPago"), 0),
-                                   Trim(miDR.Item("Pago")),
-                                   Pub_Muestra_Fecha(miDR.Item("FechaFactura"), 0),
-                                   Trim(miDR.Item("Factura")),
-                                   Trim(miDR.Item("Id_Cliente")),
-                                   Trim(miDR.Item("NombreCliente")),
-                                   Trim(miDR.Item("TipoCuenta")),
-                                   CDbl(miDR.Item("VolumenLtsVenta")),
-                                   CDbl(miDR.Item("ImporteVenta")),
-                                   CDbl(miDR.Item("ImporteCobrado")))
+                While miDR.Read()
 
 
-                RegNum += 1
+                    'CARGAMOS EL DGDETALLE 
+                    dgDetalle.Rows.Add(miDR.Item("Id_Empresa"),
+                                       Trim(miDR.Item("Sucursal")),
+                                       Pub_Muestra_Fecha(miDR.Item("FechaPago"), 0),
+                                       Trim(miDR.Item("Pago")),
+                                       Pub_Muestra_Fecha(miDR.Item("FechaFactura"), 0),
+                                       Trim(miDR.Item("Factura")),
+                                       Trim(miDR.Item("Id_Cliente")),
+                                       Trim(miDR.Item("NombreCliente")),
+                                       Trim(miDR.Item("TipoCuenta")),
+                                       CDbl(miDR.Item("VolumenLtsVenta")),
+                                       CDbl(miDR.Item("ImporteVenta")),
+                                       CDbl(miDR.Item("ImporteCobrado")))
 
-            End While
+
+                    RegNum += 1
+
+                End While
 
 
-        End If
-
-
-        miBackWorker.CancelarModal()
+            End If
+        Finally
+            If miDR IsNot Nothing Then miDR.Close()
+            miBackWorker.CancelarModal()
+        End Try
 
 
     End Sub
@@ -320,6 +331,7 @@ Partial Public Class frmComisiones_VentasAgente
             End If
 
 L0:         miBackWorker.CancelarModal()
+            If Err.Number <> 0 Then MsgBox(Err.Description, , "Error ( Exportar a Excel )")
         End If
 
 

@@ -87,6 +87,7 @@ Public Class frmCompulsaFactDiariaDet
                 Me.Barra.Maximum = NumReg + 1
             Loop
         End If
+        Resp.Close()
 
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Me.Barra.Value = Me.Barra.Maximum
@@ -152,6 +153,7 @@ Public Class frmCompulsaFactDiariaDet
                 Me.Barra.Maximum = NumReg + 1
             Loop
         End If
+        Resp.Close()
 
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Me.Barra.Value = Me.Barra.Maximum
@@ -161,8 +163,8 @@ Public Class frmCompulsaFactDiariaDet
         Dim Resp As MsgBoxResult = MsgBox("Deseas exportar la informacion mostrada en el Grid a Microsoft Excel", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Exportar a Excel")
         If Resp = MsgBoxResult.Yes Then
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-            ' Always exports the detail grid, even when the General tab is the one showing.
-            Exporta_a_Excel(Grid)
+            ' Exports the grid of the tab that is showing, by the same rule as the refresh.
+            Exporta_a_Excel(If(SSTab.SelectedTab.Name = "TabGral", GridGral, Grid))
             Me.Cursor = System.Windows.Forms.Cursors.Default
         End If
     End Sub

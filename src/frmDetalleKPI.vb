@@ -28,6 +28,7 @@ Public Class frmDetalleKPI
             dataTable.Load(sqlDatareader)
             dgv_detalle.DataSource = dataTable
         Else
+            sqlDatareader.Close()
             MsgBox("No se encontraron datos", vbOKOnly + vbInformation, "Aviso")
             Me.Close()
         End If
@@ -39,7 +40,7 @@ Public Class frmDetalleKPI
                               vbQuestion + vbYesNo,
                               "Exportar a Excel") = vbYes Then
                 ' Any error during the export jumps to Finalizacion, so the modal started below is
-                ' dismissed even when the export fails.
+                ' dismissed and the error shown when the export fails.
                 On Error GoTo Finalizacion
                 miBackWorker.IniciarModal(2)
                 clase_FormatosExcel.ExportarGridAExcelConFormaTabla(dgv_detalle)
@@ -47,6 +48,7 @@ Public Class frmDetalleKPI
             End If
 Finalizacion:
             miBackWorker.CancelarModal()
+            If Err.Number <> 0 Then MsgBox(Err.Description, , "Error ( Exportar a Excel )")
         End If
     End Sub
 

@@ -223,84 +223,88 @@ Public Class frmFactDiariaDet
 
         miBackWorker.IniciarModal(2)
 
-        Dim Reader As SqlClient.SqlDataReader = CLI_SP_RPT_VENTAS_DIARIAS_DET(dtVtsSegmentos, dtVtsCanales, dtVtsSucursales, Cliente, moneda, Pub_FechayHora_Str(DpFechaIni.Value, 1), Pub_FechayHora_Str(DpFechaFin.Value, 2))
-        Dim iReg As Integer = 0
-        Grid.Rows.Clear()
-        Grid.Rows.Clear()
+        Dim Reader As SqlClient.SqlDataReader = Nothing
+        ' The reader, the modal and the disabled button are released even when the query or a row
+        ' fails.
+        Try
+            Reader = CLI_SP_RPT_VENTAS_DIARIAS_DET(dtVtsSegmentos, dtVtsCanales, dtVtsSucursales, Cliente, moneda, Pub_FechayHora_Str(DpFechaIni.Value, 1), Pub_FechayHora_Str(DpFechaFin.Value, 2))
+            Dim iReg As Integer = 0
+            Grid.Rows.Clear()
+            Grid.Rows.Clear()
 
 
-        If Reader.HasRows Then
+            If Reader.HasRows Then
 
 
-            While Reader.Read
+                While Reader.Read
 
-                ' The order of these values must match the designer's column order exactly,
-                ' because Rows.Add fills cells by position.
-                Grid.Rows.Add(
-                              Trim(Reader("Movimiento")),
-                              Trim(Reader("Movimiento_ReFact")),
-                              Trim(Reader("OC")),
-                              Trim(Reader("Sucursal")),
-                              Format(Reader("Fecha_Fact"), "dd/MM/yyyy"),
-                              Format(Reader("Fecha_ReFact"), "dd/MM/yyyy"),
-                              Reader("año"),
-                              Reader("mes"),
-                              Reader("dia"),
-                              Reader("año_mes"),
-                              Reader("Id_Vendedor"),
-                              Reader("Vendedor"),
-                              Reader("Id_Cliente"),
-                              Reader("Cliente"),
-                              Reader("Division"),
-                              Reader("Depto"),
-                              Reader("Familia"),
-                              Reader("Articulo"),
-                              Reader("Descripcion"),
-                              Reader("Unidad_Vta"),
-                              Reader("TipoDocto"),
-                              Reader("Folio"),
-                              Reader("Cantidad"),
-                              Reader("Capacidad_Op"),
-                              Reader("Litros"),
-                              FormatNumber(Reader("Precio"), 2),
-                              FormatNumber(Reader("iva"), -1),
-                              FormatNumber(Reader("Importe_Con_Iva"), 2),
-                              FormatNumber(Reader("Importe_Sin_Iva"), 2),
-                              FormatNumber(Reader("Importe_Costo"), 2),
-                              FormatNumber(Reader("Importe_Costo_Canc"), 2),
-                              Reader("Estatus"),
-                              Format(Reader("Fecha_Cancelacion"), "dd/MM/yyyy"),
-                              Trim(Reader("Observaciones")),
-                              Reader("TipoReparto")
-                              )
+                    ' The order of these values must match the designer's column order exactly,
+                    ' because Rows.Add fills cells by position.
+                    Grid.Rows.Add(
+                                  Trim(Reader("Movimiento")),
+                                  Trim(Reader("Movimiento_ReFact")),
+                                  Trim(Reader("OC")),
+                                  Trim(Reader("Sucursal")),
+                                  Format(Reader("Fecha_Fact"), "dd/MM/yyyy"),
+                                  Format(Reader("Fecha_ReFact"), "dd/MM/yyyy"),
+                                  Reader("año"),
+                                  Reader("mes"),
+                                  Reader("dia"),
+                                  Reader("año_mes"),
+                                  Reader("Id_Vendedor"),
+                                  Reader("Vendedor"),
+                                  Reader("Id_Cliente"),
+                                  Reader("Cliente"),
+                                  Reader("Division"),
+                                  Reader("Depto"),
+                                  Reader("Familia"),
+                                  Reader("Articulo"),
+                                  Reader("Descripcion"),
+                                  Reader("Unidad_Vta"),
+                                  Reader("TipoDocto"),
+                                  Reader("Folio"),
+                                  Reader("Cantidad"),
+                                  Reader("Capacidad_Op"),
+                                  Reader("Litros"),
+                                  FormatNumber(Reader("Precio"), 2),
+                                  FormatNumber(Reader("iva"), -1),
+                                  FormatNumber(Reader("Importe_Con_Iva"), 2),
+                                  FormatNumber(Reader("Importe_Sin_Iva"), 2),
+                                  FormatNumber(Reader("Importe_Costo"), 2),
+                                  FormatNumber(Reader("Importe_Costo_Canc"), 2),
+                                  Reader("Estatus"),
+                                  Format(Reader("Fecha_Cancelacion"), "dd/MM/yyyy"),
+                                  Trim(Reader("Observaciones")),
+                                  Reader("TipoReparto")
+                                  )
 
-                ' iReg counts data rows only. The totals row added below is not included in the
-                ' title count.
-                iReg = iReg + 1
+                    ' iReg counts data rows only. The totals row added below is not included in the
+                    ' title count.
+                    iReg = iReg + 1
 
-                ' The totals use the raw reader values, not the formatted cell text.
-                Totcantidad += Reader("Cantidad")
-                Totlitros += Reader("Litros")
+                    ' The totals use the raw reader values, not the formatted cell text.
+                    Totcantidad += Reader("Cantidad")
+                    Totlitros += Reader("Litros")
 
 
-            End While
-        End If
+                End While
+            End If
 
-        ' A totals row is always appended, even when no rows matched (it then shows 0.00). It is
-        ' part of the grid, so it is also exported and sorted with the data.
-        Grid.Rows.Add()
-        Grid.Rows(Grid.Rows.Count - 1).Cells("Col_deCantidad").Value = FormatNumber(Totcantidad, 2)
-        ' DataGridView column-name lookup ignores case, so "col_delitros" finds Col_delitros.
-        Grid.Rows(Grid.Rows.Count - 1).Cells("col_delitros").Value = FormatNumber(Totlitros, 2)
+            ' A totals row is always appended, even when no rows matched (it then shows 0.00). It is
+            ' part of the grid, so it is also exported and sorted with the data.
+            Grid.Rows.Add()
+            Grid.Rows(Grid.Rows.Count - 1).Cells("Col_deCantidad").Value = FormatNumber(Totcantidad, 2)
+            ' DataGridView column-name lookup ignores case, so "col_delitros" finds Col_delitros.
+            Grid.Rows(Grid.Rows.Count - 1).Cells("col_delitros").Value = FormatNumber(Totlitros, 2)
 
-        Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Yellow
-        Me.Text = My.Application.Info.ProductName & " (" & iReg & ") Registros Encontrados "
+            Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Yellow
+            Me.Text = My.Application.Info.ProductName & " (" & iReg & ") Registros Encontrados "
+        Finally
+            If Reader IsNot Nothing Then Reader.Close()
+            miBackWorker.CancelarModal()
 
-        ' The modal and the disabled button are released only when the fill completes without an
-        ' exception.
-        miBackWorker.CancelarModal()
-
-        cmdRefrescar.Enabled = True
+            cmdRefrescar.Enabled = True
+        End Try
 
     End Sub
     Private Sub BtnExporta_a_Excel_Click(sender As Object, e As EventArgs) Handles BtnExporta_a_Excel.Click
@@ -377,7 +381,7 @@ Public Class frmFactDiariaDet
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         On Error GoTo errbtn
         Dim iRow As Integer
-        Dim rdvtas As SqlDataReader
+        Dim rdvtas As SqlDataReader = Nothing
 
         Dim filadatase As DataRow
         Dim frm As FrmReporte
@@ -428,7 +432,7 @@ Public Class frmFactDiariaDet
             filadatase("tipodocto") = rdvtas("tipodocto").ToString
             filadatase("seriefiscal") = rdvtas("seriefiscal").ToString
             filadatase("folio") = rdvtas("folio").ToString
-            filadatase("fecha") = Format(rdvtas("fecha"), "dd/MM/yyyy hh:mm:ss")
+            filadatase("fecha") = Format(rdvtas("fecha"), "dd/MM/yyyy HH:mm:ss")
             filadatase("movimiento") = rdvtas("movimiento").ToString
             filadatase("id_cliente") = rdvtas("id_cliente").ToString
             filadatase("nombre") = rdvtas("nombre").ToString
@@ -442,7 +446,7 @@ Public Class frmFactDiariaDet
             filadatase("cp") = rdvtas("cp").ToString
             filadatase("tipocredito") = rdvtas("tipocredito").ToString
             filadatase("plazo") = rdvtas("plazo").ToString
-            filadatase("fechavence") = Format(rdvtas("fechavence"), "dd/MM/yyyy hh:mm:ss")
+            filadatase("fechavence") = Format(rdvtas("fechavence"), "dd/MM/yyyy HH:mm:ss")
             filadatase("concepto") = rdvtas("concepto").ToString
             filadatase("id_vendedor") = rdvtas("id_vendedor").ToString
             filadatase("nombrevendedor") = rdvtas("nombrevendedor").ToString
@@ -521,6 +525,7 @@ Public Class frmFactDiariaDet
         Exit Sub
 
 errbtn:
+        If rdvtas IsNot Nothing Then rdvtas.Close()
         MsgBox(Err.Description, vbCritical + vbOKOnly, "Error al intentar generar el reporte")
 
     End Sub

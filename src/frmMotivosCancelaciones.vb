@@ -185,8 +185,8 @@ Public Class frmMotivosCancelaciones
         ' Restar un margen, ajuste dinámico
         _ancho = _ancho - 20 ' Ajusta según sea necesario
 
-        ' Actualizar SplitterDistance
-        splc_Info.SplitterDistance = _ancho
+        ' Actualizar SplitterDistance, within what the container allows (the setter throws past it)
+        splc_Info.SplitterDistance = Math.Min(_ancho, splc_Info.Width - splc_Info.Panel2MinSize - splc_Info.SplitterWidth)
     End Sub
 
     ''' <summary>

@@ -66,6 +66,11 @@ Public Class ComisionesKpiDashTests
             Assert.Equal(0, frm.dgGral.Rows.Count)
             Assert.All({frm.txtVolumenTotal, frm.txtImporteTotal, frm.txtVolumenCtaPropia, frm.txtVolumenCtaCaptada, frm.txtVolumenCtaAsignada, frm.RetTotal, frm.PromCumpli},
                        Sub(caja) Assert.Equal("0.00", caja.Text))
+
+            Dim boton = Buscar(Of Button)(frm, "cmdRefrescar")
+            Assert.IsType(Of SqlClient.SqlException)(SinServidor(Sub() boton.PerformClick()))
+            Assert.True(boton.Enabled)
+            Assert.Empty(Application.OpenForms.OfType(Of renmeRa.frm_modalCargando)())
         End Using
     End Sub
 

@@ -18,7 +18,7 @@ Public Class ComisionesVentasAgenteTests
             Assert.Equal(Filas("Empleados").Select(Function(e) String.Format("{0:0000} {1}", e("Id_Empleado"), e("Nombre"))), frm.lbEmpleados.SelectedItems.Cast(Of String))
             frm.cmb_Ejercicio_Obj.Text = "2026"
             frm.cmb_Perido_Obj.SelectedIndex = 10
-            Buscar(Of Button)(frm, "cmdRefrescar").PerformClick()
+            Assert.Equal(0, ConexionesQueDeja(Sub() Buscar(Of Button)(frm, "cmdRefrescar").PerformClick()))
 
             Dim empleadoDe = Filas("ComisionesFacturas").ToDictionary(Function(f) CStr(f("Factura")), Function(f) CInt(f("Id_Empleado")))
             Dim pagosDelMes = Filas("ComisionesPagos").Where(AddressOf DeNoviembre).ToList()
@@ -39,7 +39,7 @@ Public Class ComisionesVentasAgenteTests
                          {frm.PorcComCP.Text, frm.PorcComCC.Text, frm.PorcComCA.Text})
 
             g.CurrentCell = g.Rows(0).Cells("Nombre")
-            EventoCelda(g, "CellDoubleClick", 1, 0)
+            Assert.Equal(0, ConexionesQueDeja(Sub() EventoCelda(g, "CellDoubleClick", 1, 0)))
             Assert.Equal(1, frm.SSTab.SelectedIndex)
             Assert.Equal(CStr(g.Rows(0).Cells("Nombre").Value), frm.txtVendedor.Text)
             Assert.Equal(FormatCurrency(g.Rows(0).Cells("ImporteCobTotal").Value, 2), frm.txtDetImporteCob.Text)
@@ -65,6 +65,13 @@ Public Class ComisionesVentasAgenteTests
             Dim zonas = Filas("Zonas").Where(Function(z) CInt(z("Id_Region")) <> 1).Select(Function(z) CInt(z("Id_Zona"))).ToList()
             Assert.Equal(Filas("Empleados").Where(Function(e) zonas.Contains(CInt(e("Id_Zona")))).Select(Function(e) String.Format("{0:0000} {1}", e("Id_Empleado"), e("Nombre"))),
                          frm.lbEmpleados.Items.Cast(Of String))
+
+            ' With the database out of reach the error comes up and the screen is usable again.
+            frm.chkEmpleados.Checked = True
+            Dim refrescar = Buscar(Of Button)(frm, "cmdRefrescar")
+            Assert.IsType(Of SqlClient.SqlException)(SinServidor(Sub() refrescar.PerformClick()))
+            Assert.True(refrescar.Enabled)
+            Assert.Empty(Application.OpenForms.OfType(Of renmeRa.frm_modalCargando)())
         End Using
     End Sub
 

@@ -19,7 +19,7 @@ Public Class CompulsaFacturacionTests
             frm.DpFechaIni.Value = #12/15/2026#
             frm.DpFechaFin.Value = #12/15/2026#
             Dim refrescar = Buscar(Of Button)(frm, "cmdRefrescar")
-            Assert.Empty(Mensajes(Sub() refrescar.PerformClick()))
+            Assert.Equal(0, ConexionesQueDeja(Sub() Assert.Empty(Mensajes(Sub() refrescar.PerformClick()))))
             ' FA-4990 (12/14) had its warehouse entry posted on 12/15; FA-5001's regulator and FA-5007 were posted with wrong amounts.
             Assert.Equal({Fila("0", "1150-01", 903D, 20317.5D, 903D, 23327.5D, 0D, -3010D), Fila("0", "1150-02", 0D, 240D, 0D, 240D, 0D, 0D),
                           Fila("0", "4100-01", 1168.5D, 26291.25D, 1168.5D, 26309.25D, 0D, -18D), Fila("0", "4100-02", 0D, 370D, 0D, 307D, 0D, 63D)}, Filas(frm.GridGral))
@@ -45,7 +45,7 @@ Public Class CompulsaFacturacionTests
 
             frm.txtCliente.Text = ""
             frm.SSTab.SelectedTab = frm.TabDet
-            refrescar.PerformClick()
+            Assert.Equal(0, ConexionesQueDeja(Sub() refrescar.PerformClick()))
             Assert.Equal({"FA-5001", "FA-5001", "FA-5002", "FA-5003", "FA-5004", "FA-5006", "FA-5007"}, frm.Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("ColMovimiento").Value))
             Dim regulador = frm.Grid.Rows(1)
             Assert.Equal({"REG-BP", "DIARIO", "000410", "4100-02", FormatNumber(307, 2), "1150-02", FormatNumber(240, 2)},

@@ -12,7 +12,7 @@ Public Class FacturacionDiariaTests
             frm.DpFechaIni.Value = #12/1/2026#
             frm.DpFechaFin.Value = #12/15/2026#
             Dim refrescar = Buscar(Of Button)(frm, "cmdRefrescar")
-            Assert.Empty(Mensajes(Sub() refrescar.PerformClick()))
+            Assert.Equal(0, ConexionesQueDeja(Sub() Assert.Empty(Mensajes(Sub() refrescar.PerformClick()))))
             Assert.Equal({"FA-4950", "FA-4990", "FA-5001", "FA-5001", "FA-5002", "FA-5003", "FA-5004", "FA-5006", "FA-5007", Nothing}, Columna(frm.Grid, "ColMovimiento"))
             Assert.Equal({FormatNumber(98, 2), FormatNumber(2870.6, 2)}, {frm.Grid.Rows(9).Cells("Col_deCantidad").Value, frm.Grid.Rows(9).Cells("Col_delitros").Value})
 
@@ -34,6 +34,7 @@ Public Class FacturacionDiariaTests
             Using reporte = Application.OpenForms.OfType(Of renmeRa.FrmReporte).Single()
                 Dim fila = CType(reporte.Visor.ReportSource, ReportDocument).Datos.Rows(0)
                 Assert.Equal("MIL TRESCIENTOS CINCUENTA Y CINCO PESOS 46/100 M.N.", fila("ImporteconLetra"))
+                Assert.Equal("15/12/2026 16:10:00", fila("fecha"))
             End Using
 
             frm.txtCliente.Focus()
@@ -62,6 +63,10 @@ Public Class FacturacionDiariaTests
                                                      picker.BtnAceptar.PerformClick()
                                                  End Sub)
             Assert.Equal({"000031", "LAVANDERIA EL SOL"}, {frm.txtCliente.Text, frm.txtNombreCliente.Text})
+
+            Assert.IsType(Of SqlClient.SqlException)(SinServidor(Sub() refrescar.PerformClick()))
+            Assert.True(refrescar.Enabled)
+            Assert.Empty(Application.OpenForms.OfType(Of renmeRa.frm_modalCargando)())
 
             frm.ChkSucursales.Checked = False
             Assert.Equal({"Debes especificar al menos una Sucursal"}, Mensajes(Sub() refrescar.PerformClick()))

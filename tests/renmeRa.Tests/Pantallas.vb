@@ -81,6 +81,44 @@ Public Module Pantallas
         fallo?.Throw()
     End Sub
 
+    ''' <summary>Runs accion on connections that aren't pooled; returns how many of those that it opened are still open at the stand-in.</summary>
+    Public Function ConexionesQueDeja(accion As Action) As Integer
+        Dim clientes = CType(GetType(SqlServerStandIn.Servidor).GetField("_clientes", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(_servidor), List(Of Net.Sockets.TcpClient))
+        Dim antes As List(Of Net.Sockets.TcpClient)
+        SyncLock clientes
+            antes = clientes.ToList()
+        End SyncLock
+        ConCadena(renmeRa.Conexiones.CadenaConexion & "Pooling=false;", accion)
+        Dim abiertas = 0
+        For intento = 1 To 40
+            SyncLock clientes
+                abiertas = clientes.Except(antes).Count()
+            End SyncLock
+            If abiertas = 0 Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Return abiertas
+    End Function
+
+    ''' <summary>Runs accion with the database out of reach (nothing listens on the port); returns the error that it raised.</summary>
+    Public Function SinServidor(accion As Action) As Exception
+        Dim libre As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        libre.Start()
+        Dim puerto = CType(libre.LocalEndpoint, Net.IPEndPoint).Port
+        libre.Stop()
+        Return Record.Exception(Sub() ConCadena("Data Source=127.0.0.1," & puerto & ";Initial Catalog=renmeRa;User ID=pruebas;Password=pruebas;Connect Timeout=2;", accion))
+    End Function
+
+    Private Sub ConCadena(cadena As String, accion As Action)
+        Dim anterior = renmeRa.Conexiones.CadenaConexion
+        renmeRa.Conexiones.CadenaConexion = cadena
+        Try
+            accion()
+        Finally
+            renmeRa.Conexiones.CadenaConexion = anterior
+        End Try
+    End Sub
+
     ''' <summary>The values of the grid's column of that name, row by row.</summary>
     Public Function Columna(grid As DataGridView, nombre As String) As List(Of Object)
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(nombre).Value).ToList()

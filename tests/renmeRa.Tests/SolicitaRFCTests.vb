@@ -29,6 +29,18 @@ Public Class SolicitaRFCTests
     End Sub
 
     <Fact>
+    Public Sub CargaLosRegimenesUnaVezYLosUsosDelGuardado()
+        ConServidor()
+        Using frm As New renmeRa.FrmSolicitaRFC With {.Movimiento = "1001"}
+            Dim cargas = 0
+            AddHandler frm.cmb_regFiscal.DataSourceChanged, Sub() cargas += 1
+            frm.Show()
+            Assert.Equal(1, cargas)
+            Assert.Equal({"TNO0503152K7", "601", "G01", "PPD", "99"}, Mostrado(frm))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RechazaUnRFCInvalidoSinGuardar()
         ConServidor()
         Using frm = Abrir("1003")
