@@ -68,9 +68,7 @@ Public Class ComisionesKpiDashTests
                        Sub(caja) Assert.Equal("0.00", caja.Text))
 
             Dim boton = Buscar(Of Button)(frm, "cmdRefrescar")
-            Assert.IsType(Of SqlClient.SqlException)(SinServidor(Sub() boton.PerformClick()))
-            Assert.True(boton.Enabled)
-            Assert.Empty(Application.OpenForms.OfType(Of renmeRa.frm_modalCargando)())
+            ClicSinServidor(boton)
         End Using
     End Sub
 

@@ -69,9 +69,7 @@ Public Class ComisionesVentasAgenteTests
             ' With the database out of reach the error comes up and the screen is usable again.
             frm.chkEmpleados.Checked = True
             Dim refrescar = Buscar(Of Button)(frm, "cmdRefrescar")
-            Assert.IsType(Of SqlClient.SqlException)(SinServidor(Sub() refrescar.PerformClick()))
-            Assert.True(refrescar.Enabled)
-            Assert.Empty(Application.OpenForms.OfType(Of renmeRa.frm_modalCargando)())
+            ClicSinServidor(refrescar)
         End Using
     End Sub
 

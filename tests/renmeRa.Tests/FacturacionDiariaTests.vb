@@ -64,9 +64,7 @@ Public Class FacturacionDiariaTests
                                                  End Sub)
             Assert.Equal({"000031", "LAVANDERIA EL SOL"}, {frm.txtCliente.Text, frm.txtNombreCliente.Text})
 
-            Assert.IsType(Of SqlClient.SqlException)(SinServidor(Sub() refrescar.PerformClick()))
-            Assert.True(refrescar.Enabled)
-            Assert.Empty(Application.OpenForms.OfType(Of renmeRa.frm_modalCargando)())
+            ClicSinServidor(refrescar)
 
             frm.ChkSucursales.Checked = False
             Assert.Equal({"Debes especificar al menos una Sucursal"}, Mensajes(Sub() refrescar.PerformClick()))

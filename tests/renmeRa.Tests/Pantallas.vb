@@ -100,14 +100,20 @@ Public Module Pantallas
         Return abiertas
     End Function
 
-    ''' <summary>Runs accion with the database out of reach (nothing listens on the port); returns the error that it raised.</summary>
-    Public Function SinServidor(accion As Action) As Exception
+    ''' <summary>
+    ''' Clicks the button with the database out of reach (nothing listens on the port): the error comes up, and the
+    ''' button is enabled again with no loading window left open.
+    ''' </summary>
+    Public Sub ClicSinServidor(boton As Button)
         Dim libre As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         libre.Start()
         Dim puerto = CType(libre.LocalEndpoint, Net.IPEndPoint).Port
         libre.Stop()
-        Return Record.Exception(Sub() ConCadena("Data Source=127.0.0.1," & puerto & ";Initial Catalog=renmeRa;User ID=pruebas;Password=pruebas;Connect Timeout=2;", accion))
-    End Function
+        Dim cadena = renmeRa.Conexiones.CadenaConexion.Replace("," & _servidor.Puerto & ";", "," & puerto & ";") & "Connect Timeout=2;"
+        Assert.IsType(Of SqlClient.SqlException)(Record.Exception(Sub() ConCadena(cadena, AddressOf boton.PerformClick)))
+        Assert.True(boton.Enabled)
+        Assert.Empty(Application.OpenForms.OfType(Of renmeRa.frm_modalCargando)())
+    End Sub
 
     Private Sub ConCadena(cadena As String, accion As Action)
         Dim anterior = renmeRa.Conexiones.CadenaConexion
