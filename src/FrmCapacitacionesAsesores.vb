@@ -183,7 +183,7 @@ Public Class FrmCapacitacionesAsesores
     ''' Also called from btnAplicar_Click with Nothing arguments to reload, so it must not read
     ''' sender or e. Cells(0) of the advisor row must hold the employee id.
     ''' </summary>
-    Private Sub dgv_asesores_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_asesores.CellClick
+    Private Sub dgv_asesores_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_asesores.CellClick
         If dgv_asesores.SelectedRows.Count > 0 Then
             Dim targetValue As Object = dgv_asesores.SelectedRows(0).Cells(0).Value
             Dim Asignar As Integer = 0
@@ -292,7 +292,7 @@ Public Class FrmCapacitacionesAsesores
                 MsgBox("Capacitaciones actualizadas.")
                 ' Reloads the advisor's trainings from the still-selected row. This also clears
                 ' Asignaciones.
-                dgv_asesores_CellDoubleClick(Nothing, Nothing)
+                dgv_asesores_CellClick(Nothing, Nothing)
             Else
 
                 MessageBox.Show("El registro seleccionado no contiene un número válido en la primera columna.")

@@ -81,7 +81,7 @@ L0:
 
     End Sub
 
-    Private Sub FrmCompulsaAlmvsConta_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub FrmEntradasAlmacen_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         ' This keeps the tab area above the bottom filter panel, with 50 extra pixels left for the
         ' window frame.

@@ -203,7 +203,7 @@ Partial Public Class frmComisiones_VentasAgente
     ''' boxes are filled from that row before its payment detail is loaded and the detail tab is
     ''' shown.
     ''' </summary>
-    Private Sub dgGral_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgGral.CellDoubleClick
+    Private Sub dgGral_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgGral.CellDoubleClick
 
         If ((Me.dgGral.CurrentCell.RowIndex <= (Me.dgGral.Rows.Count - 1)) And dgGral.Rows.Count >= 1) Then
             ' This is the row of the current cell, not e.RowIndex. The cell text is converted
@@ -314,7 +314,7 @@ Partial Public Class frmComisiones_VentasAgente
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles txtDetRetribucionCA.TextChanged
+    Private Sub txtDetRetribucionCA_TextChanged(sender As Object, e As EventArgs) Handles txtDetRetribucionCA.TextChanged
 
     End Sub
 

@@ -20,7 +20,7 @@ Public Class frmCompulsaFactDiariaDet
     Private Sub FormateaGrid()
     End Sub
 
-    Private Sub frmSaldosClientes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmCompulsaFactDiariaDet_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         VOficina.btnMostrar(cmdRefrescar)
         iMon = 0
         FormateaGrid()
@@ -31,7 +31,7 @@ Public Class frmCompulsaFactDiariaDet
         iMon = 1
     End Sub
 
-    Private Sub frmSaldosClientes_SizeChanged(sender As Object, e As EventArgs) Handles MyBase.SizeChanged
+    Private Sub frmCompulsaFactDiariaDet_SizeChanged(sender As Object, e As EventArgs) Handles MyBase.SizeChanged
         On Error Resume Next
         ' Resize errors are ignored so that resizing never stops the form.
         SSTab.Height = Me.Height - FrameConsultas.Height - 30
@@ -232,7 +232,7 @@ Public Class frmCompulsaFactDiariaDet
     End Sub
 
 
-    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridGral.CellContentClick
+    Private Sub GridGral_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridGral.CellContentClick
 
     End Sub
 

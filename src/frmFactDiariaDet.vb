@@ -50,7 +50,7 @@ Public Class frmFactDiariaDet
     Private Sub FormateaGrid()
 
     End Sub
-    Private Sub frmSaldosClientes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmFactDiariaDet_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         VOficina.btnMostrar(cmdRefrescar)
 
         iMon = 0
@@ -184,7 +184,7 @@ Public Class frmFactDiariaDet
     ''' Errors are ignored because sizing can run before the layout is complete. For example, a form
     ''' 504 high gives a tab 464 high and a grid of 464 - 156 - 30 = 278.
     ''' </summary>
-    Private Sub frmSaldosClientes_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmFactDiariaDet_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         SSTab.Height = Me.Height - 40
         Grid.Height = SSTab.Height - FrameConsultas.Height - 30
