@@ -19,7 +19,7 @@ Public Class FrmCompulsaAlmvsConta
     ''' error the message is shown and the remaining formatting is skipped.
     ''' </summary>
     Private Sub FormateaGrid()
-        On Error GoTo L0
+        On Error GoTo ManejaError
 
         ' Alinear Derrecha Columnas Deseadas
         Grid.Columns("ColSaldoIniAlmacen").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -59,7 +59,7 @@ Public Class FrmCompulsaAlmvsConta
         Grid.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)
 
         Exit Sub
-L0:
+ManejaError:
         MsgBox(Err.Description)
     End Sub
     ''' <summary>
@@ -118,7 +118,7 @@ L0:
         Dim dr As SqlDataReader = Nothing
         Dim Row As DataRow
 
-        On Error GoTo L0
+        On Error GoTo ManejaError
 
         ' Progress only jumps 0, 50, 100. On error it is left at 50 and the "Procesando" message
         ' stays shown.
@@ -137,7 +137,8 @@ L0:
             Sucursal = ""
         End If
 
-        ' A non-numeric month makes CInt throw and jumps to L0. The year goes as typed text.
+        ' A non-numeric month makes CInt throw and jumps to ManejaError. The year goes as typed
+        ' text.
         dr = Conexiones.SP_COMPULSA_ALM_CONTA_A(NetVariables.Glb_Id_Empresa.Trim(), Sucursal.Trim(), CboEjercicioConsulta.Text, CInt(CboMesConsulta.Text))
 
         ' Clearing also drops the previous totals row, so it is not summed again below.
@@ -153,7 +154,7 @@ L0:
             Row("SALDO_INI_ALMACEN") = dr.Item("SALDO_INI_ALMACEN")
             Row("SALDO_FIN_ALMACEN") = dr.Item("SALDO_FIN_ALMACEN")
             ' From here on values arrive as text and are converted to Double by the column type. A
-            ' null becomes "", which does not convert and jumps to L0.
+            ' null becomes "", which does not convert and jumps to ManejaError.
             Row("TOTAL_ENTRADAS") = dr.Item("TOTAL_ENTRADAS").ToString
             Row("TOTAL_SALIDAS") = dr.Item("TOTAL_SALIDAS").ToString
             Row("SALDO_INI_CONTA") = dr.Item("SALDO_INI_CONTA").ToString
@@ -194,7 +195,7 @@ L0:
         Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Yellow
         Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.Maroon
         Exit Sub
-L0:
+ManejaError:
         Me.Cursor = Cursors.Default
         If dr IsNot Nothing Then dr.Close()
         MsgBox(Err.Description, , "Error ( RellenaGrid )")
@@ -241,7 +242,7 @@ L0:
 
     End Sub
     Private Function GeneraReporteExistencias() As Boolean
-        On Error GoTo L0
+        On Error GoTo ManejaError
         GeneraReporteExistencias = False
         Dim strsql As String
         Dim Cmd As SqlCommand
@@ -262,7 +263,7 @@ L0:
         Dr.Close()
         Dr = Nothing
         Exit Function
-L0:
+ManejaError:
         Me.Cursor = Cursors.Default
         Dr = Nothing
         GeneraReporteExistencias = False

@@ -5,7 +5,7 @@ Public Class FrmEntradasAlmacen
     Dim RowTemp As DataRow
 
     Private Sub FormateaGrid()
-        On Error GoTo L0
+        On Error GoTo ManejaError
 
         Grid.Columns("Col_Entrada").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         Grid.Columns("Col_CostoNeto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -20,7 +20,7 @@ Public Class FrmEntradasAlmacen
         Grid.Columns("Col_Total").DefaultCellStyle.BackColor = Color.Bisque
         Grid.DefaultCellStyle.Font = New Font("Arial", 8.25!, FontStyle.Regular)
         Exit Sub
-L0:
+ManejaError:
         MsgBox(Err.Description)
     End Sub
 
@@ -93,7 +93,7 @@ L0:
     End Sub
 
     Private Sub RellenaGrid()
-        On Error GoTo L0
+        On Error GoTo ManejaError
 
         Dim Sucursal As String
         Dim dtRow As DataRow
@@ -160,7 +160,7 @@ L0:
         Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.Maroon
 
         Exit Sub
-L0:
+ManejaError:
         Me.Cursor = Cursors.Default
         If dr IsNot Nothing Then dr.Close()
         MsgBox(Err.Description, , "Error ( RellenaGrid )")

@@ -180,8 +180,8 @@ Public Class frmComisiones_KpiDash
 
             If MsgBox("Deseas exportar la informacion mostrada en el Grid a Microsoft Excel", vbQuestion + vbYesNo, "Exportar a Excel") = vbYes Then
                 ' On every path inside the outer If, including a "No" answer and an error,
-                ' execution falls through to L0, so the modal is always closed.
-                On Error GoTo L0
+                ' execution falls through to Finalizacion, so the modal is always closed.
+                On Error GoTo Finalizacion
 
                 miBackWorker.IniciarModal(2)
 
@@ -189,7 +189,7 @@ Public Class frmComisiones_KpiDash
 
                 miBackWorker.CancelarModal()
             End If
-L0:
+Finalizacion:
             miBackWorker.CancelarModal()
             If Err.Number <> 0 Then MsgBox(Err.Description, , "Error ( Exportar a Excel )")
         End If

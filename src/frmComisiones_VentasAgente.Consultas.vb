@@ -322,7 +322,7 @@ Partial Public Class frmComisiones_VentasAgente
         ' There is no export and no prompt when the detail grid is empty.
         If dgDetalle.Rows.Count > 0 Then
             If MsgBox("Deseas exportar la informacion mostrada en el Grid a Microsoft Excel", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Exportar a Excel") = MsgBoxResult.Yes Then
-                On Error GoTo L0
+                On Error GoTo Finalizacion
 
                 miBackWorker.IniciarModal(2)
                 Exporta_a_Excel(dgDetalle)
@@ -330,7 +330,8 @@ Partial Public Class frmComisiones_VentasAgente
 
             End If
 
-L0:         miBackWorker.CancelarModal()
+Finalizacion:
+            miBackWorker.CancelarModal()
             If Err.Number <> 0 Then MsgBox(Err.Description, , "Error ( Exportar a Excel )")
         End If
 

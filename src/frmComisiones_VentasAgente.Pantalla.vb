@@ -291,14 +291,14 @@ Partial Public Class frmComisiones_VentasAgente
             If MsgBox("Deseas exportar la informacion mostrada en el Grid a Microsoft Excel", vbQuestion + vbYesNo, "Exportar a Excel") = vbYes Then
                 ' If the export fails, the handler below still closes the loading modal and shows
                 ' the error.
-                On Error GoTo ErroCarga
+                On Error GoTo ManejaError
                 miBackWorker.IniciarModal(2)
                 Exporta_a_Excel(Me.dgGral)
                 miBackWorker.CancelarModal()
             End If
             ' Exit Sub keeps a successful export from falling through into the error label.
             Exit Sub
-ErroCarga:
+ManejaError:
             miBackWorker.CancelarModal()
             MsgBox(Err.Description, , "Error ( Exportar a Excel )")
 
