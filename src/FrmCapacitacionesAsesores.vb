@@ -186,10 +186,10 @@ Public Class FrmCapacitacionesAsesores
     Private Sub dgv_asesores_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_asesores.CellClick
         If dgv_asesores.SelectedRows.Count > 0 Then
             Dim targetValue As Object = dgv_asesores.SelectedRows(0).Cells(0).Value
-            Dim Asignar As Integer = 0
+            Dim IdAsesor As Integer = 0
             Dim Mes, Ejercicio As Integer
             Asignaciones.Rows.Clear()
-            If Integer.TryParse(Convert.ToString(targetValue), Asignar) Then
+            If Integer.TryParse(Convert.ToString(targetValue), IdAsesor) Then
                 If cmb_Perido_Obj.Text.Length <= 0 Then cmb_Perido_Obj.Text = Date.Now.Month
                     Ejercicio = cmb_Ejercicio_Obj.Text
                     Mes = NumMes(UCase(cmb_Perido_Obj.Text))
@@ -200,7 +200,7 @@ Public Class FrmCapacitacionesAsesores
                     Dim parameters As New Dictionary(Of String, Object) From {
                         {"nameProcedure", "com.ABC_ListadoCapacitaciones_Vendedores"},
                         {"@Opc", 2},
-                        {"@IdEmpleado", Asignar},
+                        {"@IdEmpleado", IdAsesor},
                         {"@Zonas", dtVtsZonas},
                         {"@Asignaciones", Asignaciones},
                     {"@Ejercicio", Ejercicio},
@@ -237,11 +237,11 @@ Public Class FrmCapacitacionesAsesores
         ' A selected training row is required, yet every row of the grid is sent.
         If dgv_asesores.SelectedRows.Count > 0 AndAlso dgvCapacitaciones.SelectedRows.Count > 0 Then
             Dim targetValue As Object = dgv_asesores.SelectedRows(0).Cells(0).Value
-            Dim Asignar As Integer = 0
+            Dim IdAsesor As Integer = 0
             Dim Mes, Ejercicio As Integer
             Asignaciones.Rows.Clear()
 
-            If Integer.TryParse(Convert.ToString(targetValue), Asignar) Then
+            If Integer.TryParse(Convert.ToString(targetValue), IdAsesor) Then
                 If cmb_Perido_Obj.Text.Length <= 0 Then cmb_Perido_Obj.Text = Date.Now.Month
                 Ejercicio = cmb_Ejercicio_Obj.Text
                 Mes = NumMes(UCase(cmb_Perido_Obj.Text))
@@ -275,14 +275,14 @@ Public Class FrmCapacitacionesAsesores
                     ' Solo agrega filas si se cumplen las condiciones
                     If marca = 1 OrElse marca = 2 Then
                         Dim Capacitacion As Integer = CInt(row.Cells(0).Value.ToString())
-                        Asignaciones.Rows.Add(Asignar, Capacitacion, marca)
+                        Asignaciones.Rows.Add(IdAsesor, Capacitacion, marca)
                     End If
                 Next
                 ' @Opc 3 saves the rows in Asignaciones for this advisor.
                 Dim parameters As New Dictionary(Of String, Object) From {
                         {"nameProcedure", "com.ABC_ListadoCapacitaciones_Vendedores"},
                         {"@Opc", 3},
-                        {"@IdEmpleado", Asignar},
+                        {"@IdEmpleado", IdAsesor},
                         {"@Zonas", dtVtsZonas},
                         {"@Asignaciones", Asignaciones},
                         {"@Ejercicio", Ejercicio},

@@ -9,13 +9,13 @@ Public Class FrmListadoCapac
     Private Sub CargaInfo()
         ' Opc picks the action in com.ABC_ListadoCapacitaciones: 1 here lists, 2 adds and 3
         ' deletes, as the calls below use them.
-        Dim nuevoMovimientoInventario As New Dictionary(Of String, Object) From {
+        Dim parametros As New Dictionary(Of String, Object) From {
     {"nameProcedure", "com.ABC_ListadoCapacitaciones"},
     {"@Opc", 1},
     {"@Descripcion", TxtDescripcion.Text.Trim},
     {"@Id", 0}
     }
-        Dim tablaDatos As DataTable = consultaGenerica.GetConsultaSP(nuevoMovimientoInventario)
+        Dim tablaDatos As DataTable = consultaGenerica.GetConsultaSP(parametros)
         ' The DataSource is detached first because Rows.Clear throws on a data-bound grid.
         dgv_asesores.DataSource = Nothing
         dgv_asesores.Rows.Clear()
@@ -27,13 +27,13 @@ Public Class FrmListadoCapac
             Dim valorPrimeraColumna As Integer
             ' The first column must hold the course Id as an integer, otherwise nothing is sent.
             If Integer.TryParse(Convert.ToString(dgv_asesores.SelectedRows(0).Cells(0).Value), valorPrimeraColumna) Then
-                Dim nuevoMovimientoInventario As New Dictionary(Of String, Object) From {
+                Dim parametros As New Dictionary(Of String, Object) From {
     {"nameProcedure", "com.ABC_ListadoCapacitaciones"},
     {"@Opc", 3},
     {"@Descripcion", TxtDescripcion.Text.Trim},
     {"@Id", valorPrimeraColumna}
     }
-                Dim tablaDatos1 As DataTable = consultaGenerica.GetConsultaSP(nuevoMovimientoInventario)
+                Dim tablaDatos1 As DataTable = consultaGenerica.GetConsultaSP(parametros)
                 ' The procedure must return at least one row, and its first cell is shown as the
                 ' result message.
                 MsgBox(tablaDatos1.Rows(0)(0).ToString())
@@ -62,13 +62,13 @@ Public Class FrmListadoCapac
 
     Private Sub CmdAceptar_Click(sender As Object, e As EventArgs) Handles CmdAceptar.Click
         If Not String.IsNullOrWhiteSpace(TxtDescripcion.Text.Trim) Then
-            Dim nuevoMovimientoInventario As New Dictionary(Of String, Object) From {
+            Dim parametros As New Dictionary(Of String, Object) From {
     {"nameProcedure", "com.ABC_ListadoCapacitaciones"},
     {"@Opc", 2},
     {"@Descripcion", TxtDescripcion.Text.Trim},
     {"@Id", 0}
     }
-            Dim tablaDatos1 As DataTable = consultaGenerica.GetConsultaSP(nuevoMovimientoInventario)
+            Dim tablaDatos1 As DataTable = consultaGenerica.GetConsultaSP(parametros)
             MsgBox(tablaDatos1.Rows(0)(0).ToString())
             TxtDescripcion.Visible = False
             CmdAceptar.Visible = False

@@ -76,23 +76,23 @@ Public Class FrmSolicitaRFC
                                             {"@opcion", opc},
                                             {"@movimiento", movimiento},
                                             {"@valores", DT}}
-        Dim dtGrados As DataTable = _ClaseGenerica.GetConsultaSP(param)
+        Dim dtCatalogo As DataTable = _ClaseGenerica.GetConsultaSP(param)
 
         Select Case opc
             Case 5
-                cmb_cfdi.DataSource = dtGrados
+                cmb_cfdi.DataSource = dtCatalogo
                 cmb_cfdi.DisplayMember = "Descripcion"
                 cmb_cfdi.ValueMember = "Clave"
             Case 6
-                cmb_regFiscal.DataSource = dtGrados
+                cmb_regFiscal.DataSource = dtCatalogo
                 cmb_regFiscal.DisplayMember = "Descripcion"
                 cmb_regFiscal.ValueMember = "Clave"
             Case 7
-                cmb_FormaPago.DataSource = dtGrados
+                cmb_FormaPago.DataSource = dtCatalogo
                 cmb_FormaPago.DisplayMember = "Descripcion"
                 cmb_FormaPago.ValueMember = "Clave"
             Case 8
-                cmb_MetPago.DataSource = dtGrados
+                cmb_MetPago.DataSource = dtCatalogo
                 cmb_MetPago.DisplayMember = "Descripcion"
                 cmb_MetPago.ValueMember = "Clave"
         End Select
@@ -110,9 +110,9 @@ Public Class FrmSolicitaRFC
                                             {"@opcion", 7},
                                             {"@movimiento", cmb_MetPago.SelectedValue.ToString()},
                                             {"@valores", DT}}
-        Dim dtGrados As DataTable = _ClaseGenerica.GetConsultaSP(param)
+        Dim dtCatalogo As DataTable = _ClaseGenerica.GetConsultaSP(param)
 
-        cmb_FormaPago.DataSource = dtGrados
+        cmb_FormaPago.DataSource = dtCatalogo
         cmb_FormaPago.DisplayMember = "Descripcion"
         cmb_FormaPago.ValueMember = "Clave"
     End Sub
@@ -155,9 +155,9 @@ Public Class FrmSolicitaRFC
                                             {"@opcion", 5},
                                             {"@movimiento", cmb_regFiscal.SelectedValue.ToString()},
                                             {"@valores", DT}}
-        Dim dtGrados As DataTable = _ClaseGenerica.GetConsultaSP(param)
+        Dim dtCatalogo As DataTable = _ClaseGenerica.GetConsultaSP(param)
 
-        cmb_cfdi.DataSource = dtGrados
+        cmb_cfdi.DataSource = dtCatalogo
         cmb_cfdi.DisplayMember = "Descripcion"
         cmb_cfdi.ValueMember = "Clave"
     End Sub

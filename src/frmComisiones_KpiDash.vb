@@ -369,9 +369,9 @@ Finalizacion:
             dr = COM_SPR_Comisiones_VtasPorAgente_Gral_Kpis(dtVtsEmpleados, ejercicio, periodo)
             Dim nRow As Integer = 0
 
-            Dim totalCtaPropia As Decimal = 0
-            Dim totalCtaCaptada As Decimal = 0
-            Dim totalCtaAsiganda As Decimal = 0
+            Dim totalComisionBoost As Decimal = 0
+            Dim totalRetribucion As Decimal = 0
+            Dim totalSueldo As Decimal = 0
             Dim PromediosCompl As New List(Of Decimal)
 
 
@@ -391,22 +391,22 @@ Finalizacion:
                     Dim PromedioString As String
 
                     Dim PorcentajeAgenda As String = dr("Porcentaje Calendario").ToString.Replace("%", "").Trim
-                    Dim PorcentajeCtz As String = dr("Porcentaje Censos").ToString.Replace("%", "").Trim
-                    Dim PorcentajeCenso As String = dr("Porcentaje Control info.").ToString.Replace("%", "").Trim
-                    Dim PorcentajeCobranza As String = dr("Porcentaje LitrosCotizados").ToString.Replace("%", "").Trim
+                    Dim PorcentajeCenso As String = dr("Porcentaje Censos").ToString.Replace("%", "").Trim
+                    Dim PorcentajeCtrlInf As String = dr("Porcentaje Control info.").ToString.Replace("%", "").Trim
+                    Dim PorcentajeCtz As String = dr("Porcentaje LitrosCotizados").ToString.Replace("%", "").Trim
                     Dim PorcentajePrecio As String = dr("Porcentaje Precios").ToString.Replace("%", "").Trim
-                    Dim PorcentajeCtrlInf As String = dr("Porcentaje Dias Pago").ToString.Replace("%", "").Trim
+                    Dim PorcentajeCobranza As String = dr("Porcentaje Dias Pago").ToString.Replace("%", "").Trim
                     Dim PorcentajeCapacitaciones As String = dr("Porcentaje Capacitaciones").ToString.Replace("%", "").Trim
 
                     ' Each parsed value only feeds the sum; a percentage that is missing or not
                     ' numeric adds 0 instead of failing.
-                    If Double.TryParse(PorcentajeCenso, valCtrlInfo) Then
+                    If Double.TryParse(PorcentajeCtrlInf, valCtrlInfo) Then
                         PromediosCumCom += valCtrlInfo
                     Else
                         valCtrlInfo = 0
                     End If
 
-                    If Double.TryParse(PorcentajeCtrlInf, valCobr) Then
+                    If Double.TryParse(PorcentajeCobranza, valCobr) Then
                         PromediosCumCom += valCobr
                     Else
                         valCobr = 0
@@ -418,13 +418,13 @@ Finalizacion:
                         valAgenda = 0
                     End If
 
-                    If Double.TryParse(PorcentajeCtz, valCenso) Then
+                    If Double.TryParse(PorcentajeCenso, valCenso) Then
                         PromediosCumCom += valCenso
                     Else
                         valCenso = 0
                     End If
 
-                    If Double.TryParse(PorcentajeCobranza, valCtz) Then
+                    If Double.TryParse(PorcentajeCtz, valCtz) Then
                         PromediosCumCom += valCtz
                     Else
                         valCtz = 0
@@ -482,12 +482,10 @@ Finalizacion:
                                     CDbl(dr("Cumplimiento Informacion Objetivo")), CDbl(dr("Cumplimiento Informacion Real")), dr("Porcentaje Control info.").ToString, CDbl(dr("LitrosCotizados Objetivo")), CDbl(dr("LitrosCotizados Mensuales")), dr("Porcentaje LitrosCotizados").ToString, CDbl(dr("Dias Objetivo")), CDbl(dr("Dias Pago Promedio")),
                                     dr("Porcentaje Dias Pago").ToString, CDbl(dr("Precios Objetivo")), CDbl(dr("Precios Mensuales")), dr("Porcentaje Precios").ToString, CDbl(dr("Cumplimiento Capacitacion Objetivo")), CDbl(dr("Cumplimiento Capacitacion Real")), dr("Porcentaje Capacitaciones").ToString, CDbl(dr("VolumenLtsCobTotal")).ToString("N2"), CDbl(dr("ImporteCobTotal")).ToString("N2"), PromedioString, factor, CDbl(dr("ComisionTotal")).ToString("N2"), ComisionBoost.ToString("N2"), CDbl(dr("SueldoReal")).ToString("N2"), Retribucion.ToString("N2"))
 
-                    ' totalCtaPropia accumulates boosted commission, totalCtaCaptada total pay and
-                    ' totalCtaAsiganda fixed salary, matching the summary boxes they fill below.
-                    totalCtaPropia += ComisionBoost
-                    totalCtaCaptada += Retribucion
+                    totalComisionBoost += ComisionBoost
+                    totalRetribucion += Retribucion
                     PromediosCompl.Add(PromediosCumCom)
-                    totalCtaAsiganda += CDbl(dr("SueldoReal"))
+                    totalSueldo += CDbl(dr("SueldoReal"))
                     nRow += 1
                 End While
                 ' This must run before the CalcularTotalesTabla calls, because those totals are read
@@ -497,9 +495,9 @@ Finalizacion:
                 txtImporteTotal.Text = CalcularTotalesTabla("ImporteCobTotal").ToString("N2")
 
                 txtVolumenCtaPropia.Text = CalcularTotalesTabla("ComisionTotal").ToString("N2")
-                txtVolumenCtaCaptada.Text = totalCtaPropia.ToString("N2")
-                txtVolumenCtaAsignada.Text = totalCtaAsiganda.ToString("N2")
-                RetTotal.Text = totalCtaCaptada.ToString("N2")
+                txtVolumenCtaCaptada.Text = totalComisionBoost.ToString("N2")
+                txtVolumenCtaAsignada.Text = totalSueldo.ToString("N2")
+                RetTotal.Text = totalRetribucion.ToString("N2")
 
                 ' This is reached only when at least one row was read, so Average never sees an empty
                 ' list.

@@ -1,5 +1,5 @@
 Public Class frmMotivosCancelaciones
-    Private _consultasGestionCompras As New cancelacionesMovtos
+    Private _consultasCancelaciones As New cancelacionesMovtos
 
     Private Sub frmMotivosCancelaciones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
@@ -21,7 +21,7 @@ Public Class frmMotivosCancelaciones
 
             ' Only @Opc selects the company list; the other parameters just fill the procedure's
             ' signature.
-            Dim dtCombo = _consultasGestionCompras.GetConsultaSP(parametros)
+            Dim dtCombo = _consultasCancelaciones.GetConsultaSP(parametros)
 
             If dtCombo.Rows.Count > 0 Then
                 cmbEmpreas.DataSource = Nothing
@@ -67,7 +67,7 @@ Public Class frmMotivosCancelaciones
                 {"@Detalle", ""},
                 {"@FiltroSel", ""}
             }
-            Dim dt = _consultasGestionCompras.GetConsultaSP(parametros)
+            Dim dt = _consultasCancelaciones.GetConsultaSP(parametros)
 
             If dt.Rows.Count > 0 Then
 
@@ -89,10 +89,10 @@ Public Class frmMotivosCancelaciones
 
                     ' Column 0 is the X label and column 1 the count; a non-numeric or null count
                     ' throws and lands in the Catch.
-                    Dim _valor1 As String = row(0).ToString()
+                    Dim _valorX As String = row(0).ToString()
                     Dim _valorY As Double = Convert.ToDouble(row(1))
 
-                    chart_DashBorad.Series(0).Points.AddXY(_valor1, _valorY)
+                    chart_DashBorad.Series(0).Points.AddXY(_valorX, _valorY)
 
                 Next
 
@@ -247,7 +247,7 @@ Public Class frmMotivosCancelaciones
                 {"@FiltroSel", _valorCelda1}
                     }
 
-                Dim dt = _consultasGestionCompras.GetConsultaSP(parametros)
+                Dim dt = _consultasCancelaciones.GetConsultaSP(parametros)
 
                 If dt.Rows.Count > 0 Then
 
@@ -285,7 +285,7 @@ Public Class frmMotivosCancelaciones
     Private Sub BtnExportarExcel_Click(sender As Object, e As EventArgs) Handles BtnExportarExcel.Click
         Try
             ' Exports whatever the grid shows at the moment, whether summary or detail.
-            _consultasGestionCompras.ExportarGridAExcelConFormaTabla(dgv_detalle)
+            _consultasCancelaciones.ExportarGridAExcelConFormaTabla(dgv_detalle)
         Catch ex As Exception
             MsgBox("Error: " & ex.Message)
         End Try
