@@ -72,7 +72,6 @@ Public Class frmCompulsaFactDiariaDet
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Grid.Rows.Clear()
         Me.Barra.Value = 0
-        Grid.Rows.Clear()
         If Resp.HasRows Then  'SI HAY DATOS ENTONCES:
             Do While Resp.Read
                 Me.Barra.Value = NumReg
@@ -131,7 +130,6 @@ Public Class frmCompulsaFactDiariaDet
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         GridGral.Rows.Clear()
         Me.Barra.Value = 0
-        GridGral.Rows.Clear()
         If Resp.HasRows Then  'SI HAY DATOS ENTONCES:
             Do While Resp.Read
                 Me.Barra.Value = NumReg

@@ -58,8 +58,6 @@ Public Class frmFactDiariaDet
 
         FormateaGrid()
 
-        iOpcCbo = 0
-
         iOpcCbo = 1
 
         CatalogosSAT.pubRellenarCboCatalogos(CboMoneda, "MONEDA", False)
@@ -229,7 +227,6 @@ Public Class frmFactDiariaDet
         Try
             Reader = CLI_SP_RPT_VENTAS_DIARIAS_DET(dtVtsSegmentos, dtVtsCanales, dtVtsSucursales, Cliente, moneda, Pub_FechayHora_Str(DpFechaIni.Value, 1), Pub_FechayHora_Str(DpFechaFin.Value, 2))
             Dim iReg As Integer = 0
-            Grid.Rows.Clear()
             Grid.Rows.Clear()
 
 
@@ -469,7 +466,6 @@ Public Class frmFactDiariaDet
 
             filadatase("subtotalart") = rdvtas("subtotalart").ToString
             filadatase("subtotal") = rdvtas("subtotal").ToString
-            filadatase("impuestos") = rdvtas("impuestos").ToString
             filadatase("impuestos") = rdvtas("impuestos").ToString
             filadatase("descuentos") = rdvtas("descuentos").ToString
             filadatase("total") = rdvtas("total").ToString

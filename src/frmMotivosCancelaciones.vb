@@ -224,10 +224,8 @@ Public Class frmMotivosCancelaciones
                 ' Weekly and monthly rows carry their period's start date in the second-to-last
                 ' column and its end date in the last; DateTime.Parse reads them with the current
                 ' culture.
-                Dim _fechaFinTexto As String = dgv_detalle.Rows(e.RowIndex).Cells(dgv_detalle.ColumnCount - 1).Value.ToString()
-
                 _fechaInicio = DateTime.Parse(dgv_detalle.Rows(e.RowIndex).Cells(dgv_detalle.ColumnCount - 2).Value.ToString())
-                _fechaFin = DateTime.Parse(_fechaFinTexto)
+                _fechaFin = DateTime.Parse(dgv_detalle.Rows(e.RowIndex).Cells(dgv_detalle.ColumnCount - 1).Value.ToString())
                 ' A period row is drilled by its dates alone, so no grouping or selected value is
                 ' sent.
                 _OPCFILTRO = "NINGUNO"
