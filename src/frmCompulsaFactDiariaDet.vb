@@ -51,7 +51,7 @@ Public Class frmCompulsaFactDiariaDet
         Dim NumReg As Integer
         Dim TmpCliente As String
         Dim TmpMoneda As String
-        Dim TmpCode As String
+        Dim TmpSucursal As String
 
         TmpCliente = ""
         If Len(Trim(txtCliente.Text)) = 0 Then
@@ -63,11 +63,11 @@ Public Class frmCompulsaFactDiariaDet
         TmpMoneda = UCase(Trim(CboMoneda.SelectedValue))
 
         If Trim(UCase(CboSucursalConsulta.Text)) = "TODOS" Or Trim(UCase(CboSucursalConsulta.Text)) = "TODAS" Or Trim(UCase(CboSucursalConsulta.Text)) = "0" Then
-            TmpCode = "0"
+            TmpSucursal = "0"
         Else
-            TmpCode = CboSucursalConsulta.Text
+            TmpSucursal = CboSucursalConsulta.Text
         End If
-        Resp = CONTA_SP_COMPULSA_CTAS_CLI_DET_1(TmpCode, TmpCliente, TmpMoneda, Pub_FechayHora_Str(DpFechaIni.Value, 1), Pub_FechayHora_Str(DpFechaFin.Value, 2))
+        Resp = CONTA_SP_COMPULSA_CTAS_CLI_DET_1(TmpSucursal, TmpCliente, TmpMoneda, Pub_FechayHora_Str(DpFechaIni.Value, 1), Pub_FechayHora_Str(DpFechaFin.Value, 2))
         NumReg = 0
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Grid.Rows.Clear()
@@ -97,7 +97,7 @@ Public Class frmCompulsaFactDiariaDet
         Dim NumReg As Integer
         Dim TmpCliente As String
         Dim TmpMoneda As String
-        Dim TmpCode As String
+        Dim TmpSucursal As String
         Dim iDetPorSucursal As Integer
 
         iDetPorSucursal = 0
@@ -111,9 +111,9 @@ Public Class frmCompulsaFactDiariaDet
 
         ' Same branch rule as the detail query.
         If Trim(UCase(CboSucursalConsulta.Text)) = "TODOS" Or Trim(UCase(CboSucursalConsulta.Text)) = "TODAS" Or Trim(UCase(CboSucursalConsulta.Text)) = "0" Then
-            TmpCode = "0"
+            TmpSucursal = "0"
         Else
-            TmpCode = CboSucursalConsulta.Text
+            TmpSucursal = CboSucursalConsulta.Text
         End If
 
         ' The checkbox is sent as 1 or 0. It only feeds the general query, which is why the tab
@@ -124,7 +124,7 @@ Public Class frmCompulsaFactDiariaDet
             iDetPorSucursal = 0
         End If
 
-        Resp = CONTA_SP_COMPULSA_CTAS_CLI_DET(TmpCode, TmpCliente, TmpMoneda, Pub_FechayHora_Str(DpFechaIni.Value, 1), Pub_FechayHora_Str(DpFechaFin.Value, 2), iDetPorSucursal)
+        Resp = CONTA_SP_COMPULSA_CTAS_CLI_DET(TmpSucursal, TmpCliente, TmpMoneda, Pub_FechayHora_Str(DpFechaIni.Value, 1), Pub_FechayHora_Str(DpFechaFin.Value, 2), iDetPorSucursal)
 
         NumReg = 0
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
